@@ -4,7 +4,6 @@ Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 	
 	
-	Public igs1_1 As Integer
 	
 	'Windows フォーム デザイナーで必要です。
 	

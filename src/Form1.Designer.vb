@@ -7,9 +7,6 @@ Partial Public Class Form1
     Public Const B1280 As Integer = 1280
     Public Const B720 As Integer = 720
 
-    Public igs1_1 As Integer
-    Public igs_max1_1 As Integer
-    Public iwfs1_1 As Integer
 
 
     '//=スタート 0=

@@ -20,10 +20,10 @@ Partial Public Class Form1
         ' 264), just short of the 400 by 200 hold at (440, 260).
         If ch_GameOver_Scnt >= 41 And ch_GameOver_Scnt <= 70 Then
             Graphics.FromImage(CanvasWork).DrawImage(Img,
-                                  640 - 6.65 * (ch_GameOver_Scnt - 41),
-                                  360 - 3.3 * (ch_GameOver_Scnt - 41),
-                                  13.3 * (ch_GameOver_Scnt - 41),
-                                  6.6 * (ch_GameOver_Scnt - 41)
+                                  CInt(640 - 6.65 * (ch_GameOver_Scnt - 41)),
+                                  CInt(360 - 3.3 * (ch_GameOver_Scnt - 41)),
+                                  CInt(13.3 * (ch_GameOver_Scnt - 41)),
+                                  CInt(6.6 * (ch_GameOver_Scnt - 41))
                                   )
         End If
         If ch_GameOver_Scnt >= 71 And ch_GameOver_Scnt <= 150 Then
@@ -33,10 +33,10 @@ Partial Public Class Form1
         ' Frames 151 to 180 shrink it back toward the center, to about 14 by 9 at frame 180.
         If ch_GameOver_Scnt >= 151 And ch_GameOver_Scnt <= 180 Then
             Graphics.FromImage(CanvasWork).DrawImage(Img,
-                                    440 + 6.65 * (ch_GameOver_Scnt - 151),
-                                    260 + 3.3 * (ch_GameOver_Scnt - 151),
-                                    400 - 13.3 * (ch_GameOver_Scnt - 151),
-                                    200 - 6.6 * (ch_GameOver_Scnt - 151)
+                                    CInt(440 + 6.65 * (ch_GameOver_Scnt - 151)),
+                                    CInt(260 + 3.3 * (ch_GameOver_Scnt - 151)),
+                                    CInt(400 - 13.3 * (ch_GameOver_Scnt - 151)),
+                                    CInt(200 - 6.6 * (ch_GameOver_Scnt - 151))
                                     )
         End If
         ' Past frame 180 the counter is parked at 183 and ch_Jiki1_1_Active drops to 1, so
@@ -143,10 +143,10 @@ Partial Public Class Form1
             mx.RotateAt(0.0F, New Point(640, 360))
             Dim gr = Graphics.FromImage(CanvasWork)
             gr.Transform = mx
-            gr.DrawImage(ImageCg, 640 - 5.55 * (m_GameTime - (1 + Suu200)),
-                                  360 - 2.75 * (m_GameTime - (1 + Suu200)),
-                                  11.1 * (m_GameTime - (1 + Suu200)),
-                                  5.5 * (m_GameTime - (1 + Suu200))
+            gr.DrawImage(ImageCg, CInt(640 - 5.55 * (m_GameTime - (1 + Suu200))),
+                                  CInt(360 - 2.75 * (m_GameTime - (1 + Suu200))),
+                                  CInt(11.1 * (m_GameTime - (1 + Suu200))),
+                                  CInt(5.5 * (m_GameTime - (1 + Suu200)))
                                   )
         End If
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
@@ -160,10 +160,10 @@ Partial Public Class Form1
 
             Dim gr = Graphics.FromImage(CanvasWork)
             gr.Transform = mx
-            gr.DrawImage(ImageCg, 440 + 5.55 * (m_GameTime - (164 + Suu200)),
-                                  260 + 2.75 * (m_GameTime - (164 + Suu200)),
-                                  400 - 11.1 * (m_GameTime - (164 + Suu200)),
-                                  200 - 5.5 * (m_GameTime - (164 + Suu200))
+            gr.DrawImage(ImageCg, CInt(440 + 5.55 * (m_GameTime - (164 + Suu200))),
+                                  CInt(260 + 2.75 * (m_GameTime - (164 + Suu200))),
+                                  CInt(400 - 11.1 * (m_GameTime - (164 + Suu200))),
+                                  CInt(200 - 5.5 * (m_GameTime - (164 + Suu200)))
                                   )
         End If
     End Sub
@@ -186,10 +186,10 @@ Partial Public Class Form1
             Dim gr = Graphics.FromImage(CanvasWork)
             gr.Transform = mx
 
-            gr.DrawImage(ImageCg, 640 - 5.55 * (m_GameTime - (1 + Suu200)),
-                                  360 - 2.75 * (m_GameTime - (1 + Suu200)),
-                                  11.1 * (m_GameTime - (1 + Suu200)),
-                                  5.5 * (m_GameTime - (1 + Suu200))
+            gr.DrawImage(ImageCg, CInt(640 - 5.55 * (m_GameTime - (1 + Suu200))),
+                                  CInt(360 - 2.75 * (m_GameTime - (1 + Suu200))),
+                                  CInt(11.1 * (m_GameTime - (1 + Suu200))),
+                                  CInt(5.5 * (m_GameTime - (1 + Suu200)))
                                   )
         End If
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
@@ -205,10 +205,10 @@ Partial Public Class Form1
             Dim gr = Graphics.FromImage(CanvasWork)
             gr.Transform = mx
 
-            gr.DrawImage(ImageCg, 440 + 5.55 * (m_GameTime - (164 + Suu200)),
-                                  260 + 2.75 * (m_GameTime - (164 + Suu200)),
-                                  400 - 11.1 * (m_GameTime - (164 + Suu200)),
-                                  200 - 5.5 * (m_GameTime - (164 + Suu200))
+            gr.DrawImage(ImageCg, CInt(440 + 5.55 * (m_GameTime - (164 + Suu200))),
+                                  CInt(260 + 2.75 * (m_GameTime - (164 + Suu200))),
+                                  CInt(400 - 11.1 * (m_GameTime - (164 + Suu200))),
+                                  CInt(200 - 5.5 * (m_GameTime - (164 + Suu200)))
                                   )
         End If
     End Sub
@@ -238,9 +238,9 @@ Partial Public Class Form1
             ' At k = 36 the image is 1274 by 720 at (3, 0), close to the full-screen hold that
             ' follows, after one full turn.
             gr.DrawImage(Img00_00,
-                         640 - 17.7 * (m_GameTime + 1600),
-                         360 - 10.0 * (m_GameTime + 1600),
-                         35.4 * (m_GameTime + 1600),
+                         CInt(640 - 17.7 * (m_GameTime + 1600)),
+                         CInt(360 - 10.0 * (m_GameTime + 1600)),
+                         CInt(35.4 * (m_GameTime + 1600)),
                          20 * (m_GameTime + 1600)
                          )
         End If
@@ -259,9 +259,9 @@ Partial Public Class Form1
             gr.Transform = mx
 
             gr.DrawImage(Img00_01,
-                         640 - 17.7 * (m_GameTime + 1400),
-                         360 - 10.0 * (m_GameTime + 1400),
-                         35.4 * (m_GameTime + 1400),
+                         CInt(640 - 17.7 * (m_GameTime + 1400)),
+                         CInt(360 - 10.0 * (m_GameTime + 1400)),
+                         CInt(35.4 * (m_GameTime + 1400)),
                          20 * (m_GameTime + 1400)
                          )
         End If
@@ -279,10 +279,10 @@ Partial Public Class Form1
             ' At k = 36 this is about 660 by 274 at (310, 223), meeting the 310, 220, 660, 280
             ' hold.
             gr.DrawImage(Img03,
-                         640 - 9.16 * (m_GameTime + 1500),
-                         360 - 3.8 * (m_GameTime + 1500),
-                         18.32 * (m_GameTime + 1500),
-                         7.6 * (m_GameTime + 1500)
+                         CInt(640 - 9.16 * (m_GameTime + 1500)),
+                         CInt(360 - 3.8 * (m_GameTime + 1500)),
+                         CInt(18.32 * (m_GameTime + 1500)),
+                         CInt(7.6 * (m_GameTime + 1500))
                          )
         End If
 
@@ -339,10 +339,10 @@ Partial Public Class Form1
             Dim gr = Graphics.FromImage(CanvasWork)
             gr.Transform = mx
             gr.DrawImage(Img02,
-                         640 - 9.16 * (m_GameTime + 1500),
-                         360 - 4.16 * (m_GameTime + 1500),
-                         18.32 * (m_GameTime + 1500),
-                         8.32 * (m_GameTime + 1500)
+                         CInt(640 - 9.16 * (m_GameTime + 1500)),
+                         CInt(360 - 4.16 * (m_GameTime + 1500)),
+                         CInt(18.32 * (m_GameTime + 1500)),
+                         CInt(8.32 * (m_GameTime + 1500))
                          )
         End If
 
