@@ -104,7 +104,7 @@ Partial Public Class Form1
             Case Keys.Q
                 D2_1D = 1
             Case Keys.W
-                D2_1D = 1
+                D2_1D = 0
             Case Keys.E
                 m_Lock_Mk = 1
             Case Keys.R
@@ -228,9 +228,8 @@ Partial Public Class Form1
                     ch_Jiki1_1_Shot1_1_No = 0
                 End If
             End If
-            ' Successive clicks give ships 1, 2, 3, 1, 2, 3. The seventh click reaches 7, leaves
-            ' m_Jiki_No as it was, and resets the counter to 0, so one full cycle takes seven
-            ' clicks.
+            ' Successive clicks give ships 1, 2, 3, 1, 2, 3. The sixth click resets the counter
+            ' to 0, so the seventh click starts again at ship 1.
             If m_GameTime >= -1200 And m_GameTime <= 200 Then
                 Click_Jiki_No += 1
                 If Click_Jiki_No = 0 Then
@@ -254,7 +253,7 @@ Partial Public Class Form1
                 If Click_Jiki_No = 6 Then
                     m_Jiki_No = 3
                 End If
-                If Click_Jiki_No >= 7 Then
+                If Click_Jiki_No >= 6 Then
                     Click_Jiki_No = 0
                 End If
             End If
