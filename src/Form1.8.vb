@@ -71,7 +71,7 @@ Partial Public Class Form1
                         End If
                         If i2 >= 200 And i2 <= ch_Jiki1_1_Shot1_1_MAX Then
                             ch_Jiki1_1_Shot1_1_Drt(i2) += 1
-                            Call MovePtnJiki1_1Shot1_1_Dr3_1(i2, -18, -1.3, 5)
+                            Call MovePtnJiki1_1Shot1_1_Dr3_1(i2, -18, -1.2, 5)
                         End If
                     End If
                 End If
@@ -93,20 +93,19 @@ Partial Public Class Form1
                 ' Do...Loop While tests enemy 0 before it checks the bound, so at least one enemy
                 ' is always tested.
                 Do
-                    ' A scoring hit needs the enemy at x 580 or less. The shot box reaches 90
+                    ' A scoring hit needs the enemy at x 1420 or less. The shot box reaches 90
                     ' pixels ahead, up to 10 behind the enemy's left edge, and spans 30 pixels
                     ' down. The loop does not stop after a hit, so one shot scores 2 for every
                     ' enemy it overlaps in the same frame.
-                    If ch_Teki1_1_Px(i6) <= 1000 - 420 And ch_Jiki1_1_Shot1_1_Px(i2) + 90 >= ch_Teki1_1_Px(i6) - 10 And ch_Jiki1_1_Shot1_1_Px(i2) <= ch_Teki1_1_Px(i6) + 30 And ch_Jiki1_1_Shot1_1_Py(i2) + 30 >= ch_Teki1_1_Py(i6) And ch_Jiki1_1_Shot1_1_Py(i2) <= ch_Teki1_1_Py(i6) + 30 Then
+                    If ch_Teki1_1_Px(i6) <= 1000 + 420 And ch_Jiki1_1_Shot1_1_Px(i2) + 90 >= ch_Teki1_1_Px(i6) - 10 And ch_Jiki1_1_Shot1_1_Px(i2) <= ch_Teki1_1_Px(i6) + 30 And ch_Jiki1_1_Shot1_1_Py(i2) + 30 >= ch_Teki1_1_Py(i6) And ch_Jiki1_1_Shot1_1_Py(i2) <= ch_Teki1_1_Py(i6) + 30 Then
                         m_Score += 2
 
-                        ' Enemies 0 to 49 and 57 to 245 are set to explode on any hit. Enemy 53
+                        ' Enemies 0 to 52 and 57 to 245 are set to explode on any hit. Enemy 53
                         ' always explodes, 54 only from game time 4500, and the last slot only
-                        ' from 3100. Indexes 50 to 52 and 55 add score but are not set to explode
-                        ' here.
+                        ' from 3100. Index 55 adds score but is not set to explode here.
                         If i6 >= 0 And i6 <= 12 Then ch_Teki1_1_BonBon(i6) = 1
                         If i6 >= 13 And i6 <= 29 Then ch_Teki1_1_BonBon(i6) = 1
-                        If i6 >= 30 And i6 <= 49 Then ch_Teki1_1_BonBon(i6) = 1
+                        If i6 >= 30 And i6 <= 52 Then ch_Teki1_1_BonBon(i6) = 1
 
                         If i6 = 53 Then ch_Teki1_1_BonBon(i6) = 1
                         If i6 = 54 And m_GameTime >= 4500 Then ch_Teki1_1_BonBon(i6) = 1
@@ -123,7 +122,7 @@ Partial Public Class Form1
                         ch_Jiki1_1_Shot1_1_Stb(i2, i6) = 1
                     End If
                     ' This test only marks the pair for sparks and gives no score or explosion. It
-                    ' reaches enemies up to x 1310, where the scoring test above stops at 580, and
+                    ' reaches enemies up to x 1310, where the scoring test above stops at 1420, and
                     ' its shot box is 30 pixels wide instead of 90.
                     If ch_Teki1_1_Px(i6) <= 1310 And ch_Jiki1_1_Shot1_1_Px(i2) + 30 >= ch_Teki1_1_Px(i6) - 10 And ch_Jiki1_1_Shot1_1_Px(i2) <= ch_Teki1_1_Px(i6) + 30 And ch_Jiki1_1_Shot1_1_Py(i2) + 30 >= ch_Teki1_1_Py(i6) And ch_Jiki1_1_Shot1_1_Py(i2) <= ch_Teki1_1_Py(i6) + 30 Then
                         ch_Jiki1_1_Shot1_1_Stb(i2, i6) = 1

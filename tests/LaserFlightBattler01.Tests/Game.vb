@@ -52,6 +52,15 @@ Friend NotInheritable Class Game
         Next
     End Sub
 
+    ''' <summary>
+    ''' Jumps to the last title frame, where the loop itself switches to stage 1, and ticks on to
+    ''' the stage's first flying frame, 201.
+    ''' </summary>
+    Public Sub StartStage()
+        Me("m_GameTime") = -802
+        Tick(3)
+    End Sub
+
     Public Sub KeyDown(key As Keys)
         Handler("Form1_KeyDown", New KeyEventArgs(key))
     End Sub
