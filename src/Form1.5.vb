@@ -116,9 +116,8 @@ Partial Public Class Form1
 
             AutoPlay_Jiki1_1_Cmt += 1
 
-            ' Steps 10 to 30 span 21 frames, against 20 for the other runs. So each cycle ends 6
-            ' px lower than it began, and only the clamp at the end bounds this drift.
-            If AutoPlay_Jiki1_1_Cmt >= 10 And AutoPlay_Jiki1_1_Cmt <= 30 Then
+            ' Each run spans 20 frames, so every cycle ends where it began.
+            If AutoPlay_Jiki1_1_Cmt >= 11 And AutoPlay_Jiki1_1_Cmt <= 30 Then
 
                 ch_Jiki1_1_Py += 6
 
@@ -156,7 +155,7 @@ Partial Public Class Form1
 
             AutoPlay_Jiki1_1_Cmt += 1
 
-            If AutoPlay_Jiki1_1_Cmt >= 10 And AutoPlay_Jiki1_1_Cmt <= 30 Then
+            If AutoPlay_Jiki1_1_Cmt >= 11 And AutoPlay_Jiki1_1_Cmt <= 30 Then
 
                 ch_Jiki1_1_Py += 6
 
@@ -223,7 +222,7 @@ Partial Public Class Form1
 
             AutoPlay_Jiki1_1_Cmt += 1
 
-            If AutoPlay_Jiki1_1_Cmt >= 10 And AutoPlay_Jiki1_1_Cmt <= 30 Then
+            If AutoPlay_Jiki1_1_Cmt >= 11 And AutoPlay_Jiki1_1_Cmt <= 30 Then
 
                 ch_Jiki1_1_Py += 6
 
@@ -290,9 +289,9 @@ Partial Public Class Form1
 
             If AutoPlay_Jiki1_1_Cmt >= 301 And AutoPlay_Jiki1_1_Cmt <= 337 Then
 
-                ' Cos is even and Sin is odd, so these steps equal those of the first loop.
+                ' The negative angle runs this loop the other way round from the first.
                 ch_Jiki1_1_Px += 8 * Math.Cos(-10 * (AutoPlay_Jiki1_1_Cmt - 301) * Math.PI / 180)
-                ch_Jiki1_1_Py += -8 * Math.Sin(-10 * (AutoPlay_Jiki1_1_Cmt - 301) * Math.PI / 180)
+                ch_Jiki1_1_Py += 8 * Math.Sin(-10 * (AutoPlay_Jiki1_1_Cmt - 301) * Math.PI / 180)
 
             End If
 
@@ -315,9 +314,9 @@ Partial Public Class Form1
         ' Clamping runs after the scripted move, so a step that would leave the area is cut short.
         ' Later steps then start from the clamped point.
         If m_AutoPlay_On >= 1 And m_AutoPlay_On <= 3 Then
-            ' The left limit applies only from time 221, which leaves the negative start set by
-            ' InitJiki1_1 free during the entry.
-            If m_GameTime >= 221 Then
+            ' The left limit applies only from time 261, like the manual one, which leaves the
+            ' negative start set by InitJiki1_1 free during the entry.
+            If m_GameTime >= 261 Then
 
                 '自機位置補正
                 If ch_Jiki1_1_Px <= 0 Then ch_Jiki1_1_Px = 0
