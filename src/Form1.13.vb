@@ -260,7 +260,7 @@ Partial Public Class Form1
                     ch_Item1_1_drt1_1(k0, k1) += 1
                     If ch_Item1_1_drt1_1(k0, k1) >= 1 And ch_Item1_1_drt1_1(k0, k1) <= 15 Then
 
-                        If k0 >= 0 And k0 <= ch_Teki1_1_MAX Then
+                        If k0 >= 0 And k0 <= 55 Then
                             ' Speed grows with the background, so background 3 gives 11 px per
                             ' frame.
                             ch_Item1_1_dx(k0, k1) = 8 + m_Back_No

@@ -194,11 +194,11 @@ Partial Public Class Form1
                             ' A new Graphics is taken per sprite, so no transform carries over
                             ' from the previous bullet.
                             DisplayGmen = Graphics.FromImage(CanvasWork)
-                            ' The 34 × 10 image is placed at x-17 so it is horizontally centred on
-                            ' the rotation pivot.
+                            ' The 34 × 10 image is placed at (x-17, y-5) so it is centred on the
+                            ' rotation pivot.
                             DisplayGmen.Transform = canvasMat
                             'System.Drawing.Rectangle(x, y, width, height)
-                            DisplayGmen.DrawImage(PicSt1_Ks_Zak0_4_Val00.Image, New System.Drawing.Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_V3_Val0_0_0_x(X0, X1) - 17), CInt(ch_Teki1_1_V3_Val0_0_0_y(X0, X1) - 15)), New System.Drawing.Size(34, 10)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(34, 10)), GraphicsUnit.Pixel)
+                            DisplayGmen.DrawImage(PicSt1_Ks_Zak0_4_Val00.Image, New System.Drawing.Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_V3_Val0_0_0_x(X0, X1) - 17), CInt(ch_Teki1_1_V3_Val0_0_0_y(X0, X1) - 5)), New System.Drawing.Size(34, 10)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(34, 10)), GraphicsUnit.Pixel)
 
                             ' The 24 × 24 overlay is drawn only on the frame stf is 100, then
                             ' cleared so it shows once per setting.

@@ -244,9 +244,9 @@ Partial Public Class Form1
                                 ch_Teki1_1_Uw_V1_Val1_0_0_dr(i, j) = Math.PI
                             End If
                             If ch_Teki1_1_Uw_V1_Val1_0_0_drt(i, j) >= 11 And ch_Teki1_1_Uw_V1_Val1_0_0_drt(i, j) <= 300 Then
-                                ' Subtracting from PI gives a positive sin, so unlike Val0 this
-                                ' shot curves downward first.
-                                ch_Teki1_1_Uw_V1_Val1_0_0_dr(i, j) -= 0.024434609527920613
+                                ' Adding to PI gives a negative sin, so like Val0 this shot
+                                ' curves upward first.
+                                ch_Teki1_1_Uw_V1_Val1_0_0_dr(i, j) += 0.024434609527920613
                             End If
                             If ch_Teki1_1_Uw_V1_Val1_0_0_drt(i, j) >= 301 Then
                                 ch_Teki1_1_Uw_V1_Val1_0_0_drt(i, j) = 0

@@ -359,10 +359,9 @@ Partial Public Class Form1
                             g0 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g0.Transform = m_mat
 
-                            ' This sprite's box spans y - 17 to y - 3, so it sits above the pivot
-                            ' rather than centred on it.
+                            ' This sprite's box spans y - 7 to y + 7, centred on the pivot.
                             g0.DrawImage(PicSt1_Fbs0_12_Val01.Image,
-                                        New Rectangle(New Point(CInt(ch_Teki1_1_Bw_U_V1_Val0_0_0_x(i, j) - 23), CInt(ch_Teki1_1_Bw_U_V1_Val0_0_0_y(i, j) - 17)),
+                                        New Rectangle(New Point(CInt(ch_Teki1_1_Bw_U_V1_Val0_0_0_x(i, j) - 23), CInt(ch_Teki1_1_Bw_U_V1_Val0_0_0_y(i, j) - 7)),
                                         New Size(46, 14)),
                                         New Rectangle(New Point(0, 0), New Size(46, 14)), GraphicsUnit.Pixel)
 

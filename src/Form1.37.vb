@@ -316,7 +316,6 @@ Partial Public Class Form1
         m_GameTime += 1 'Z11
 
         DisplayBack0_0_0(CanvasWork) 'Z12
-        DisplayTeki1_1_Uw_V5_Val0_0_0(CanvasWork)
         ' Enemies are drawn only from 201 to 8000.
         If m_GameTime >= 201 And m_GameTime <= 8000 Then DisplayTeki1_1(CanvasWork)
         DisplayTeki1_1_Bakuhatuen1_1_0(CanvasWork)
@@ -336,6 +335,7 @@ Partial Public Class Form1
 
         DisplayTeki1_1_Dw_V1_Val0_0_0(CanvasWork) 'X60
         DisplayTeki1_1_Dw_V5_Val0_0_0(CanvasWork)
+        DisplayTeki1_1_Uw_V5_Val0_0_0(CanvasWork)
         DisplayTeki1_1_Uw_V1_Val0_0_0(CanvasWork)
         DisplayTeki1_1_Uw_V1_Val1_0_0(CanvasWork)
         DisplayTeki1_1_Ut_V1_Val1_0_0(CanvasWork)

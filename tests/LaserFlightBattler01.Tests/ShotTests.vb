@@ -1,7 +1,7 @@
 Public Class ShotTests
 
     ''' <summary>Places enemy slot n by the stage's own spawn routine and a flying shot 40 px to its left.</summary>
-    Private Shared Sub ShotMeetsEnemy(game As Game, n As Integer, x As Integer)
+    Friend Shared Sub ShotMeetsEnemy(game As Game, n As Integer, x As Integer)
         game.Call("PutTeki1_1p", n, x, 300, 6, 6)
         game("ch_Jiki1_1_Shot1_1_Active")(0) = 1
         game("ch_Jiki1_1_Shot1_1_Px")(0) = x - 40
