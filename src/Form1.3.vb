@@ -292,11 +292,12 @@ Partial Public Class Form1
             If m_Back_No = 6 Or m_Back_No = 7 Then
                 ' The counter runs 1 to 121 and then resets. Each cycle is 121 ticks long.
                 ch_Back6_0_0_Bou00_Mct += 1
-                ' Mc rises on ticks 10-60, which is 51 ticks, and holds on 61-70.
-                If ch_Back6_0_0_Bou00_Mct >= 10 And ch_Back6_0_0_Bou00_Mct <= 60 Then
+                ' Mc rises on ticks 11-60, which is 50 ticks, and holds on 61-70.
+                If ch_Back6_0_0_Bou00_Mct >= 11 And ch_Back6_0_0_Bou00_Mct <= 60 Then
                     ch_Back6_0_0_Bou00_Mc += 1
                 End If
-                ' Mc falls on ticks 71-120, which is 50 ticks. It holds on 1-9 of the next cycle.
+                ' Mc falls on ticks 71-120, which is 50 ticks, so each cycle returns it to where it
+                ' began. It holds on 1-10 of the next cycle.
                 If ch_Back6_0_0_Bou00_Mct >= 71 And ch_Back6_0_0_Bou00_Mct <= 120 Then
                     ch_Back6_0_0_Bou00_Mc -= 1
                 End If

@@ -77,7 +77,7 @@ Partial Public Class Form1
 
 
 			Dim myFont_04 As New Font("Geneva", 12, FontStyle.Bold)
-			Dim myBrush_04 As New SolidBrush(Color.Cyan)
+			Dim myBrush_04 As New SolidBrush(Color.OrangeRed)
 			Dim myPoint_04 As New Point(130, 50 + Cnt_x2)
 			Graphics.FromImage(CanvasWork).DrawString("JIKI LIFE", myFont_04, myBrush_04, myPoint_04)
 

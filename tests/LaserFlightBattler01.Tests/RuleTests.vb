@@ -26,4 +26,16 @@ Public Class RuleTests
             Assert.Equal(8, CInt(game("ch_Item1_1_dx")(56, 0)))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Stage6StripsReturnTogetherEveryCycle()
+        Using game As New Game()
+            game.StartStage()
+            game.Menu("BackNo6ToolStripMenuItem")
+            game.Tick(30)
+            Dim mc = CInt(game("ch_Back6_0_0_Bou00_Mc"))
+            game.Tick(121)
+            Assert.Equal(mc, CInt(game("ch_Back6_0_0_Bou00_Mc")))
+        End Using
+    End Sub
 End Class
