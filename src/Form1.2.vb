@@ -348,6 +348,10 @@ Partial Public Class Form1
         ' every load above succeeded.
         Me.ContextMenuStrip = ContextMenuStrip1
 
+        ' Item slots start at (0, 0), where the ship also stands until the title moves it, so they
+        ' are parked first; otherwise the first title collects all of them as score.
+        InitItem1_1()
+
         ' This must stay after every image assignment. An exception on any line above skips the
         ' rest of the handler, so the timer is never enabled and the game loop does not start.
         ' Load runs on the UI thread and a Windows Forms timer ticks through the message loop, so
