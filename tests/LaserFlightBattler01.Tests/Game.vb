@@ -4,9 +4,9 @@ Imports System.Reflection
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Drives the real Form1 as the program does: Form1_Load once, then Timer1_Tick, key, mouse and
-''' menu handlers called one by one. Timer1 is stopped after loading so that the test alone ticks.
-''' Private members are reached with reflection.
+''' Drives the real Form1 as the program does: the form is shown, which runs Form1_Load, then
+''' Timer1_Tick, key, mouse and menu handlers are called one by one. Timer1 is stopped after
+''' loading so that the test alone ticks. Private members are reached with reflection.
 ''' </summary>
 Friend NotInheritable Class Game
     Implements IDisposable
@@ -17,7 +17,7 @@ Friend NotInheritable Class Game
     Public Sub New()
         Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
         Form = New Form1()
-        Handler("Form1_Load", EventArgs.Empty)
+        Form.Show()
         Timer.Enabled = False
     End Sub
 
@@ -61,6 +61,29 @@ Friend NotInheritable Class Game
         Tick(3)
     End Sub
 
+    ''' <summary>
+    ''' Places enemy slot n by the stage's own spawn routine at (x, 300) and a flying shot 40 px to
+    ''' its left, so that the next tick's shot pass meets it.
+    ''' </summary>
+    Public Sub ShotMeetsEnemy(n As Integer, x As Integer)
+        [Call]("PutTeki1_1p", n, x, 300, 6, 6)
+        Me("ch_Jiki1_1_Shot1_1_Active")(0) = 1
+        Me("ch_Jiki1_1_Shot1_1_Px")(0) = x - 40
+        Me("ch_Jiki1_1_Shot1_1_Py")(0) = 300
+    End Sub
+
+    ''' <summary>Whether the named drawing routine paints anything on an empty canvas.</summary>
+    Public Function Draws(name As String) As Boolean
+        Using canvas As New Bitmap(1280, 720)
+            [Call](name, canvas)
+            Dim data = canvas.LockBits(New Rectangle(0, 0, 1280, 720), Imaging.ImageLockMode.ReadOnly, Imaging.PixelFormat.Format32bppArgb)
+            Dim pixels(data.Stride * data.Height - 1) As Byte
+            Runtime.InteropServices.Marshal.Copy(data.Scan0, pixels, 0, pixels.Length)
+            canvas.UnlockBits(data)
+            Return pixels.Any(Function(b) b <> 0)
+        End Using
+    End Function
+
     Public Sub KeyDown(key As Keys)
         Handler("Form1_KeyDown", New KeyEventArgs(key))
     End Sub
@@ -76,7 +99,6 @@ Friend NotInheritable Class Game
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Timer.Enabled = False
         My.Computer.Audio.Stop()
         Form.Dispose()
     End Sub

@@ -1,18 +1,62 @@
-Public Class ShotTests
+Public Class PlayTests
 
-    ''' <summary>Places enemy slot n by the stage's own spawn routine and a flying shot 40 px to its left.</summary>
-    Friend Shared Sub ShotMeetsEnemy(game As Game, n As Integer, x As Integer)
-        game.Call("PutTeki1_1p", n, x, 300, 6, 6)
-        game("ch_Jiki1_1_Shot1_1_Active")(0) = 1
-        game("ch_Jiki1_1_Shot1_1_Px")(0) = x - 40
-        game("ch_Jiki1_1_Shot1_1_Py")(0) = 300
+    <Fact>
+    Public Sub TheScheduleSendsEnemiesAndACollisionCostsALife()
+        Using game As New Game()
+            game.StartStage()
+            game("m_GameTime") = 600
+            game.Tick()
+            Assert.Equal(1, CInt(game("ch_Teki1_1_Active")(0)))
+            game.KeyDown(Keys.P)
+            Dim lives = CInt(game("m_Jiki_Suu"))
+            game.Call("PutTeki1_1p", 5, CInt(game("ch_Jiki1_1_Px")) + 40, CInt(game("ch_Jiki1_1_Py")) + 10, 0, 0)
+            game.Tick(25)
+            Assert.Equal(lives - 1, CInt(game("m_Jiki_Suu")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LosingTheLastLifePlaysGameOverAndInvincibilityKeepsLives()
+        Using game As New Game()
+            game.StartStage()
+            game.Menu("JikiSuu1ToolStripMenuItem")
+            game("ch_Jiki1_1_BonBon") = 1
+            game.Tick(21)
+            Assert.Equal(0, CInt(game("m_Jiki_Suu")))
+            Assert.Equal(2, CInt(game("ch_Jiki1_1_Active")))
+            game.Tick(182)
+            Assert.Equal(10, CInt(game("m_Jiki_Suu")))
+            game.KeyDown(Keys.O)
+            game("ch_Jiki1_1_BonBon") = 1
+            game.Tick(30)
+            Assert.Equal(10, CInt(game("m_Jiki_Suu")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ADestroyedEnemyDropsItemsThatTheShipCollects()
+        Using game As New Game()
+            game.StartStage()
+            game.Tick(60)
+            game("m_GameTime") = 1200
+            game.ShotMeetsEnemy(5, 600)
+            game.Tick(200)
+            Assert.Equal(9, CInt(game("m_Itemusuu")))
+            Assert.Equal(2 + 46 + 9 * 24 * 6 * 2, CInt(game("m_Score")))
+            Assert.Equal(8, CInt(game("ch_Item1_1_Jiki1_1_Speed")))
+            game.KeyDown(Keys.I)
+            game.ShotMeetsEnemy(6, 600)
+            game.Tick(200)
+            Assert.Equal(18, CInt(game("m_Itemusuu")))
+            Assert.Equal(0, CInt(game("ch_Item1_1_Jiki1_1_Speed")))
+        End Using
     End Sub
 
     <Fact>
     Public Sub AShotDestroysAnEnemyOnTheRightOfTheScreen()
         Using game As New Game()
             game.StartStage()
-            ShotMeetsEnemy(game, 0, 1000)
+            game.ShotMeetsEnemy(0, 1000)
             Dim score = CInt(game("m_Score"))
             game.Tick()
             Assert.Equal(1, CInt(game("ch_Teki1_1_BonBon")(0)))
@@ -24,7 +68,7 @@ Public Class ShotTests
     Public Sub EveryShipOfTheLastBandExplodes()
         Using game As New Game()
             game.StartStage()
-            ShotMeetsEnemy(game, 51, 500)
+            game.ShotMeetsEnemy(51, 500)
             game.Tick()
             Assert.Equal(1, CInt(game("ch_Teki1_1_BonBon")(51)))
         End Using

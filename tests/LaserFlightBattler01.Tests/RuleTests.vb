@@ -20,7 +20,7 @@ Public Class RuleTests
         Using game As New Game()
             game.StartStage()
             game("m_GameTime") = 3100
-            ShotTests.ShotMeetsEnemy(game, 56, 600)
+            game.ShotMeetsEnemy(56, 600)
             game.Tick(19)
             Assert.Equal(1, CInt(game("ch_Item1_1_Active")(56, 0)))
             Assert.Equal(8, CInt(game("ch_Item1_1_dx")(56, 0)))
