@@ -44,16 +44,11 @@ Partial Class Version1
         '
         'Version1
         '
-        Me.AcceptButton = Me.OKButton
         Me.ClientSize = New System.Drawing.Size(344, 148)
         Me.Controls.Add(Me.LabelTitle)
         Me.Controls.Add(Me.LabelVersion)
         Me.Controls.Add(Me.OKButton)
-        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
-        Me.MaximizeBox = False
-        Me.MinimizeBox = False
         Me.Name = "Version1"
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "About"
         Me.ResumeLayout(False)
         Me.PerformLayout()
