@@ -72,16 +72,21 @@ Friend NotInheritable Class Game
         Me("ch_Jiki1_1_Shot1_1_Py")(0) = 300
     End Sub
 
-    ''' <summary>Whether the named drawing routine paints anything on an empty canvas.</summary>
-    Public Function Draws(name As String) As Boolean
+    ''' <summary>The ARGB pixels that the named drawing routine paints on an empty canvas.</summary>
+    Public Function Paint(name As String) As Integer()
         Using canvas As New Bitmap(1280, 720)
             [Call](name, canvas)
             Dim data = canvas.LockBits(New Rectangle(0, 0, 1280, 720), Imaging.ImageLockMode.ReadOnly, Imaging.PixelFormat.Format32bppArgb)
-            Dim pixels(data.Stride * data.Height - 1) As Byte
+            Dim pixels(1280 * 720 - 1) As Integer
             Runtime.InteropServices.Marshal.Copy(data.Scan0, pixels, 0, pixels.Length)
             canvas.UnlockBits(data)
-            Return pixels.Any(Function(b) b <> 0)
+            Return pixels
         End Using
+    End Function
+
+    ''' <summary>Whether the named drawing routine paints anything on an empty canvas.</summary>
+    Public Function Draws(name As String) As Boolean
+        Return Paint(name).Any(Function(p) p <> 0)
     End Function
 
     Public Sub KeyDown(key As Keys)

@@ -38,4 +38,34 @@ Public Class RuleTests
             Assert.Equal(mc, CInt(game("ch_Back6_0_0_Bou00_Mc")))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub EnemyShotSpritesAreCentredWhereTheyFly()
+        Using game As New Game()
+            game.StartStage()
+            For Each shot In {("PicSt1_Ks_Zak0_4_Val00", "ch_Teki1_1_V3_Val0_0_0_", 20, "DisplayTeki1_1_V3_Val0_0_0"),
+                              ("PicSt1_Fbs0_12_Val01", "ch_Teki1_1_Bw_U_V1_Val0_0_0_", 56, "DisplayTeki1_1_Bw_U_V1_Val0_0_0")}
+                Dim art As New Bitmap(64, 64)
+                Graphics.FromImage(art).Clear(Color.Red)
+                CType(game(shot.Item1), PictureBox).Image = art
+                game(shot.Item2 & "active")(shot.Item3, 0) = 1
+                game(shot.Item2 & "x")(shot.Item3, 0) = 600
+                game(shot.Item2 & "y")(shot.Item3, 0) = 300
+                game(shot.Item2 & "dr")(shot.Item3, 0) = Math.PI
+                Dim pixels = game.Paint(shot.Item4)
+                Dim rows = Enumerable.Range(0, 720).Where(Function(y) pixels(y * 1280 + 600) <> 0).ToList()
+                ' Rows y - h/2 to y + h/2 - 1 are painted when the sprite is centred on y = 300.
+                Assert.Equal(599, rows.First() + rows.Last())
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Ship2sGaugeHasNoShip3Colour()
+        Using game As New Game()
+            game.StartStage()
+            game("m_Jiki_No") = 2
+            Assert.DoesNotContain(Color.Cyan.ToArgb(), game.Paint("Draw_Gage1_1_1"))
+        End Using
+    End Sub
 End Class
