@@ -57,9 +57,10 @@ Public Class DisplayTests
     Public Sub LivesItemsSetTheCountShownInTheHud()
         Using game As New Game()
             game.StartStage()
+            Dim shown = game.Paint("DrawJikiSuu1_1_1")
             game.Menu("JikiSuu100ToolStripMenuItem")
             Assert.Equal(100, CInt(game("m_Jiki_Suu")))
-            Assert.True(game.Draws("DrawJikiSuu1_1_1"))
+            Assert.NotEqual(shown, game.Paint("DrawJikiSuu1_1_1"))
         End Using
     End Sub
 End Class

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' Tests run one at a time: WinForms under Mono is single-threaded.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
