@@ -64,11 +64,20 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub BgmOnPlaysTheLoopAndOffStopsIt()
+    Public Sub BgmOnAndOffUncheckEachOtherAndTheLoopIsInTheOutput()
         Using game As New Game()
-            game.Menu("SoundBgmOnToolStripMenuItem")
+            Dim bgmOff = game.Menu("SoundBgmOffToolStripMenuItem")
+            Dim bgmOn = game.Menu("SoundBgmOnToolStripMenuItem")
+            Assert.True(bgmOn.Checked)
+            Assert.False(bgmOff.Checked)
             game.Menu("SoundBgmOffToolStripMenuItem")
+            Assert.True(bgmOff.Checked)
+            Assert.False(bgmOn.Checked)
         End Using
+        ' Both the On item and the stage start play this loop, read relative to the working directory.
+        Dim wav = IO.File.ReadAllBytes("sound/bgm01_loop1_f_in_out.wav")
+        Assert.Equal("RIFF", Text.Encoding.ASCII.GetString(wav, 0, 4))
+        Assert.Equal("WAVE", Text.Encoding.ASCII.GetString(wav, 8, 4))
     End Sub
 
     <Fact>
