@@ -95,6 +95,7 @@ Partial Public Class Form1
                                             New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(k0, k1) - 10, ch_Teki1_1_Bakuhatuen1_1_0_y(k0, k1) - 10), New Size(20, 20)),
                                             New Rectangle(New Point(80, 0), New Size(80, 80)),
                                             GraphicsUnit.Pixel)
+                                g.Dispose()
                             End If
 
                             If k1 >= 16 And k1 <= 31 Then
@@ -103,6 +104,7 @@ Partial Public Class Form1
                                             New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(k0, k1) - 20, ch_Teki1_1_Bakuhatuen1_1_0_y(k0, k1) - 20), New Size(40, 40)),
                                             New Rectangle(New Point(160, 0), New Size(80, 80)),
                                             GraphicsUnit.Pixel)
+                                g.Dispose()
                             End If
 
                             ' This band takes its cell from PicZbak5b, while the other size bands
@@ -113,6 +115,7 @@ Partial Public Class Form1
                                             New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(k0, k1) - 30, ch_Teki1_1_Bakuhatuen1_1_0_y(k0, k1) - 30), New Size(60, 60)),
                                             New Rectangle(New Point(240, 0), New Size(80, 80)),
                                             GraphicsUnit.Pixel)
+                                g.Dispose()
                             End If
 
                             If k1 >= 48 And k1 <= 55 Then
@@ -121,6 +124,7 @@ Partial Public Class Form1
                                             New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(k0, k1) - 40, ch_Teki1_1_Bakuhatuen1_1_0_y(k0, k1) - 40), New Size(80, 80)),
                                             New Rectangle(New Point(400, 0), New Size(80, 80)),
                                             GraphicsUnit.Pixel)
+                                g.Dispose()
                             End If
 
                             ' This band's lower bound is ch_Teki1_1_MAX, not the end of the
@@ -132,6 +136,7 @@ Partial Public Class Form1
                                             New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(k0, k1) - 40, ch_Teki1_1_Bakuhatuen1_1_0_y(k0, k1) - 40), New Size(80, 80)),
                                             New Rectangle(New Point(400, 0), New Size(80, 80)),
                                             GraphicsUnit.Pixel)
+                                g.Dispose()
                             End If
 
                         End If
@@ -147,6 +152,7 @@ Partial Public Class Form1
                                                           New Size(20 - 2 * (ch_Teki1_1_BonBon_Cnt(k0) - 12), 20 - 2 * (ch_Teki1_1_BonBon_Cnt(k0) - 12))),
                                             New Rectangle(New Point(80, 0), New Size(80, 80)),
                                             GraphicsUnit.Pixel)
+                                g.Dispose()
                             End If
 
                             ' The image is 40 px and shrinks by 4 per frame, while the offset
@@ -159,6 +165,7 @@ Partial Public Class Form1
                                                           New Size(40 - 4 * (ch_Teki1_1_BonBon_Cnt(k0) - 12), 40 - 4 * (ch_Teki1_1_BonBon_Cnt(k0) - 12))),
                                             New Rectangle(New Point(160, 0), New Size(80, 80)),
                                             GraphicsUnit.Pixel)
+                                g.Dispose()
                             End If
 
                             If k1 >= 32 And k1 <= 47 Then
@@ -169,6 +176,7 @@ Partial Public Class Form1
                                                           New Size(60 - 6 * (ch_Teki1_1_BonBon_Cnt(k0) - 12), 60 - 6 * (ch_Teki1_1_BonBon_Cnt(k0) - 12))),
                                             New Rectangle(New Point(240, 0), New Size(80, 80)),
                                             GraphicsUnit.Pixel)
+                                g.Dispose()
                             End If
 
                             If k1 >= 48 And k1 <= 55 Then
@@ -179,6 +187,7 @@ Partial Public Class Form1
                                                           New Size(80 - 8 * (ch_Teki1_1_BonBon_Cnt(k0) - 12), 80 - 8 * (ch_Teki1_1_BonBon_Cnt(k0) - 12))),
                                             New Rectangle(New Point(400, 0), New Size(80, 80)),
                                             GraphicsUnit.Pixel)
+                                g.Dispose()
                             End If
 
                             If k1 >= ch_Teki1_1_MAX And k1 <= ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
@@ -189,6 +198,7 @@ Partial Public Class Form1
                                                           New Size(80 - 8 * (ch_Teki1_1_BonBon_Cnt(k0) - 12), 80 - 8 * (ch_Teki1_1_BonBon_Cnt(k0) - 12))),
                                             New Rectangle(New Point(400, 0), New Size(80, 80)),
                                             GraphicsUnit.Pixel)
+                                g.Dispose()
                             End If
 
                         End If
@@ -429,6 +439,8 @@ Partial Public Class Form1
                                                 New Rectangle(New Point(ch_Item1_1_x(k0, k1), ch_Item1_1_y(k0, k1)), New Size(32, 16)),
                                                 New Rectangle(New Point(0, 0), New Size(32, 16)),
                                                 GraphicsUnit.Pixel)
+                                    g.Dispose()
+                                    m.Dispose()
 
                                 End If
                             End If
