@@ -182,6 +182,8 @@ Partial Public Class Form1
                                 g2.DrawImage(PicZak1y_Val1_1_Stf1_1.Image, New Rectangle(New Point(ch_Teki1_1_V1_Val0_0_0_x(ie0, ie1) - 17 + 12, ch_Teki1_1_V1_Val0_0_0_y(ie0, ie1) - 12), New Size(24, 24)), New Rectangle(New Point(0, 0), New Size(24, 24)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_V1_Val0_0_0_stf(ie0, ie1) = 0
                             End If
+                            g2.Dispose()
+                            tmpMat1.Dispose()
                         End If
                     End If
 
@@ -454,6 +456,8 @@ Partial Public Class Form1
                                 g2.DrawImage(PicZak2y_Val1_1_Stf1_1.Image, New Rectangle(New Point(ch_Teki1_1_V1_Val1_0_0_x(ie0, ie1) - 17 + 18, ch_Teki1_1_V1_Val1_0_0_y(ie0, ie1) - 15), New Size(36, 30)), New Rectangle(New Point(0, 0), New Size(36, 30)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_V1_Val1_0_0_stf(ie0, ie1) = 0
                             End If
+                            g2.Dispose()
+                            tmpMat1.Dispose()
                         End If
                     End If
 
