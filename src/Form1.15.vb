@@ -186,9 +186,9 @@ Partial Public Class Form1
 						ch_Teki1_1_V1_Val2_0_0_active(ie0, ie1) = 0
 					End If
 					If ch_Teki1_1_V1_Val2_0_0_x(ie0, ie1) > 0 Then
-						' Either condition alone allows the test, so it still runs while the ship
-						' is active even after ch_Jiki1_1_BonBon is already set.
-						If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+						' Both conditions are required, so the test runs only while the ship is
+						' active and ch_Jiki1_1_BonBon is not yet set.
+						If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 							' The hit box is 40 by 20 pixels, Px+30 to Px+70 and Py+20 to Py+40,
 							' tested against the bullet's centre point only.
 							If ch_Teki1_1_V1_Val2_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 30 And ch_Teki1_1_V1_Val2_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 70 Then
@@ -241,6 +241,8 @@ Partial Public Class Form1
 						g_Graphics.DrawImage(PicZak3y_Val1_1_Stf1_1.Image, New Rectangle(New Point(ch_Teki1_1_V1_Val2_0_0_x(ievm1_1_0_0, ievm1_1_0_1) - 17 + 29, ch_Teki1_1_V1_Val2_0_0_y(ievm1_1_0_0, ievm1_1_0_1) - 14), New Size(26, 28)), New Rectangle(New Point(0, 0), New Size(26, 28)), GraphicsUnit.Pixel)
 						ch_Teki1_1_V1_Val2_0_0_stf(ievm1_1_0_0, ievm1_1_0_1) = 0
 					End If
+					g_Graphics.Dispose()
+					g_Matrix.Dispose()
 				End If
 			End If
 		End If
@@ -259,6 +261,8 @@ Partial Public Class Form1
 						g_Graphics.DrawImage(PicZak3y_Val2_1_Stf1_1.Image, New Rectangle(New Point(ch_Teki1_1_V1_Val2_0_0_x(ievm1_1_0_0, ievm1_1_0_1) - 15 + 27, ch_Teki1_1_V1_Val2_0_0_y(ievm1_1_0_0, ievm1_1_0_1) - 11 - 1), New Size(22, 24)), New Rectangle(New Point(0, 0), New Size(22, 24)), GraphicsUnit.Pixel)
 						ch_Teki1_1_V1_Val2_0_0_stf(ievm1_1_0_0, ievm1_1_0_1) = 0
 					End If
+					g_Graphics.Dispose()
+					g_Matrix.Dispose()
 				End If
 			End If
 		End If
@@ -277,6 +281,8 @@ Partial Public Class Form1
 						g_Graphics.DrawImage(PicZak3y_Val3_1_Stf1_1.Image, New Rectangle(New Point(ch_Teki1_1_V1_Val2_0_0_x(ievm1_1_0_0, ievm1_1_0_1) - 13 + 23, ch_Teki1_1_V1_Val2_0_0_y(ievm1_1_0_0, ievm1_1_0_1) - 9 - 1), New Size(24, 20)), New Rectangle(New Point(0, 0), New Size(24, 20)), GraphicsUnit.Pixel)
 						ch_Teki1_1_V1_Val2_0_0_stf(ievm1_1_0_0, ievm1_1_0_1) = 0
 					End If
+					g_Graphics.Dispose()
+					g_Matrix.Dispose()
 				End If
 			End If
 		End If
@@ -296,6 +302,8 @@ Partial Public Class Form1
 					If ch_Teki1_1_V1_Val2_0_0_stf(ievm1_1_0_0, ievm1_1_0_1) = 1 Then
 						ch_Teki1_1_V1_Val2_0_0_stf(ievm1_1_0_0, ievm1_1_0_1) = 0
 					End If
+					g_Graphics.Dispose()
+					g_Matrix.Dispose()
 				End If
 			End If
 		End If
@@ -342,6 +350,8 @@ Partial Public Class Form1
 									g_Graphics.DrawImage(PicZak3y_Val1_1_Stf1_1.Image, New Rectangle(New Point(ch_Teki1_1_V1_Val2_0_0_x(ie0, ie1) - 17 + 29, ch_Teki1_1_V1_Val2_0_0_y(ie0, ie1) - 14), New Size(26, 28)), New Rectangle(New Point(0, 0), New Size(26, 28)), GraphicsUnit.Pixel)
 									ch_Teki1_1_V1_Val2_0_0_stf(ie0, ie1) = 0
 								End If
+								g_Graphics.Dispose()
+								g_Matrix.Dispose()
 							End If
 						End If
 					End If
