@@ -237,6 +237,8 @@ Partial Public Class Form1
                         g.DrawImage(PicZak4y_Val1_1_Stf1_1.Image, New Rectangle(New Point(ch_Teki1_1_V1_Val3_0_0_x(ievm1_1_0_0, ievm1_1_0_1) - 54 / 2 + 48, ch_Teki1_1_V1_Val3_0_0_y(ievm1_1_0_0, ievm1_1_0_1) - 38 / 2), New Size(32, 38)), New Rectangle(New Point(0, 0), New Size(32, 38)), System.Drawing.GraphicsUnit.Pixel)
                         ch_Teki1_1_V1_Val3_0_0_stf(ievm1_1_0_0, ievm1_1_0_1) = 0
                     End If
+                    g.Dispose()
+                    matrix.Dispose()
 
                 End If
             End If
@@ -256,6 +258,8 @@ Partial Public Class Form1
                         g.DrawImage(PicZak4y_Val2_1_Stf1_1.Image, New Rectangle(New Point(ch_Teki1_1_V1_Val3_0_0_x(ievm1_1_0_0, ievm1_1_0_1) - 28 / 2 + 30, ch_Teki1_1_V1_Val3_0_0_y(ievm1_1_0_0, ievm1_1_0_1) - 24 / 2), New Size(28, 24)), New Rectangle(New Point(0, 0), New Size(28, 24)), System.Drawing.GraphicsUnit.Pixel)
                         ch_Teki1_1_V1_Val3_0_0_stf(ievm1_1_0_0, ievm1_1_0_1) = 0
                     End If
+                    g.Dispose()
+                    matrix.Dispose()
 
                 End If
             End If
@@ -275,6 +279,8 @@ Partial Public Class Form1
                         g.DrawImage(PicZak4y_Val3_1_Stf1_1.Image, New Rectangle(New Point(ch_Teki1_1_V1_Val3_0_0_x(ievm1_1_0_0, ievm1_1_0_1) - 30 / 2 + 30, ch_Teki1_1_V1_Val3_0_0_y(ievm1_1_0_0, ievm1_1_0_1) - 18 / 2), New Size(22, 18)), New Rectangle(New Point(0, 0), New Size(22, 18)), System.Drawing.GraphicsUnit.Pixel)
                         ch_Teki1_1_V1_Val3_0_0_stf(ievm1_1_0_0, ievm1_1_0_1) = 0
                     End If
+                    g.Dispose()
+                    matrix.Dispose()
 
                 End If
             End If
@@ -294,6 +300,8 @@ Partial Public Class Form1
                         g.DrawImage(PicZak4y_Val4_1_Stf1_1.Image, New Rectangle(New Point(ch_Teki1_1_V1_Val3_0_0_x(ievm1_1_0_0, ievm1_1_0_1) - 24 / 2 + 23, ch_Teki1_1_V1_Val3_0_0_y(ievm1_1_0_0, ievm1_1_0_1) - 26 / 2), New Size(26, 26)), New Rectangle(New Point(0, 0), New Size(26, 26)), System.Drawing.GraphicsUnit.Pixel)
                         ch_Teki1_1_V1_Val3_0_0_stf(ievm1_1_0_0, ievm1_1_0_1) = 0
                     End If
+                    g.Dispose()
+                    matrix.Dispose()
 
                 End If
             End If
@@ -313,6 +321,8 @@ Partial Public Class Form1
                         g.DrawImage(PicZak4y_Val5_1_Stf1_1.Image, New Rectangle(New Point(ch_Teki1_1_V1_Val3_0_0_x(ievm1_1_0_0, ievm1_1_0_1) - 24 / 2 + 23, ch_Teki1_1_V1_Val3_0_0_y(ievm1_1_0_0, ievm1_1_0_1) - 22 / 2), New Size(24, 22)), New Rectangle(New Point(0, 0), New Size(24, 22)), System.Drawing.GraphicsUnit.Pixel)
                         ch_Teki1_1_V1_Val3_0_0_stf(ievm1_1_0_0, ievm1_1_0_1) = 0
                     End If
+                    g.Dispose()
+                    matrix.Dispose()
 
                 End If
             End If
@@ -344,6 +354,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicZak4y_Val1_1_Stf1_1.Image, New Rectangle(New Point(ch_Teki1_1_V1_Val3_0_0_x(ie0m3_9, ie1) - 54 / 2 + 48, ch_Teki1_1_V1_Val3_0_0_y(ie0m3_9, ie1) - 38 / 2), New Size(32, 38)), New Rectangle(New Point(0, 0), New Size(32, 38)), System.Drawing.GraphicsUnit.Pixel)
                                     ch_Teki1_1_V1_Val3_0_0_stf(ie0m3_9, ie1) = 0
                                 End If
+                                g.Dispose()
+                                matrix.Dispose()
                             End If
                         End If
                     End If
