@@ -247,6 +247,8 @@ Partial Public Class Form1
                         gr.DrawImage(PicZak5y_Val1_1_Stf1_1.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V1_Val4_0_0_x(ievm1_1_0_0, ievm1_1_0_1) - 18 + 43), CInt(ch_Teki1_1_V1_Val4_0_0_y(ievm1_1_0_0, ievm1_1_0_1) - 12)), New Size(26, 24)), New Rectangle(New Point(0, 0), New Size(26, 24)), GraphicsUnit.Pixel)
                         ch_Teki1_1_V1_Val4_0_0_stf(ievm1_1_0_0, ievm1_1_0_1) = 0
                     End If
+                    gr.Dispose()
+                    Matrix.Dispose()
                 End If
             End If
         End If
@@ -263,6 +265,8 @@ Partial Public Class Form1
                         gr.DrawImage(PicZak5y_Val2_1_Stf1_1.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V1_Val4_0_0_x(ievm1_1_0_0, ievm1_1_0_1) - 17 + 35), CInt(ch_Teki1_1_V1_Val4_0_0_y(ievm1_1_0_0, ievm1_1_0_1) - 14)), New Size(22, 28)), New Rectangle(New Point(0, 0), New Size(22, 28)), GraphicsUnit.Pixel)
                         ch_Teki1_1_V1_Val4_0_0_stf(ievm1_1_0_0, ievm1_1_0_1) = 0
                     End If
+                    gr.Dispose()
+                    Matrix.Dispose()
                 End If
             End If
         End If
@@ -279,6 +283,8 @@ Partial Public Class Form1
                         gr.DrawImage(PicZak5y_Val3_1_Stf1_1.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V1_Val4_0_0_x(ievm1_1_0_0, ievm1_1_0_1) - 15 + 32), CInt(ch_Teki1_1_V1_Val4_0_0_y(ievm1_1_0_0, ievm1_1_0_1) - 10)), New Size(22, 20)), New Rectangle(New Point(0, 0), New Size(22, 20)), GraphicsUnit.Pixel)
                         ch_Teki1_1_V1_Val4_0_0_stf(ievm1_1_0_0, ievm1_1_0_1) = 0
                     End If
+                    gr.Dispose()
+                    Matrix.Dispose()
                 End If
             End If
         End If
@@ -308,6 +314,8 @@ Partial Public Class Form1
                                     gr.DrawImage(PicZak5y_Val1_1_Stf1_1.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V1_Val4_0_0_x(ie0, ie1) - 18 + 43), CInt(ch_Teki1_1_V1_Val4_0_0_y(ie0, ie1) - 12)), New Size(26, 24)), New Rectangle(New Point(0, 0), New Size(26, 24)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V1_Val4_0_0_stf(ie0, ie1) = 0
                                 End If
+                                gr.Dispose()
+                                Matrix.Dispose()
                             End If
                         End If
                     End If
