@@ -306,6 +306,8 @@ Partial Public Class Form1
                         ' frames where it was set again.
                         ch_Teki1_1_V1_Val5_0_0_stf(ievm1_1_0_0, ievm1_1_0_1) = 0
                     End If
+                    g2.Dispose()
+                    Beki1.Dispose()
                 End If
             End If
         End If
@@ -334,6 +336,8 @@ Partial Public Class Form1
                                 GraphicsUnit.Pixel)
                         ch_Teki1_1_V1_Val5_0_0_stf(ievm1_1_0_0, ievm1_1_0_1) = 0
                     End If
+                    g2.Dispose()
+                    Beki1.Dispose()
                 End If
             End If
         End If
@@ -360,6 +364,8 @@ Partial Public Class Form1
                                 GraphicsUnit.Pixel)
                         ch_Teki1_1_V1_Val5_0_0_stf(ievm1_1_0_0, ievm1_1_0_1) = 0
                     End If
+                    g2.Dispose()
+                    Beki1.Dispose()
                 End If
             End If
         End If
@@ -386,6 +392,8 @@ Partial Public Class Form1
                                 GraphicsUnit.Pixel)
                         ch_Teki1_1_V1_Val5_0_0_stf(ievm1_1_0_0, ievm1_1_0_1) = 0
                     End If
+                    g2.Dispose()
+                    Beki1.Dispose()
                 End If
             End If
         End If
@@ -413,6 +421,8 @@ Partial Public Class Form1
                                 GraphicsUnit.Pixel)
                         ch_Teki1_1_V1_Val5_0_0_stf(ievm1_1_0_0, ievm1_1_0_1) = 0
                     End If
+                    g2.Dispose()
+                    Beki1.Dispose()
                 End If
             End If
         End If
@@ -459,6 +469,8 @@ Partial Public Class Form1
                                             GraphicsUnit.Pixel)
                                     ch_Teki1_1_V1_Val5_0_0_stf(ie0, ie1) = 0
                                 End If
+                                g2.Dispose()
+                                Beki1.Dispose()
                             End If
                         End If
                     End If
