@@ -618,7 +618,7 @@ Partial Class Form1
         '
         'PicBack0_0_0
         '
-        Me.PicBack0_0_0.Location = New System.Drawing.Point(ch_Teki1_1_Bkf1_1_Hn1_1_MAX, 38)
+        Me.PicBack0_0_0.Location = New System.Drawing.Point(23, 38)
         Me.PicBack0_0_0.Name = "PicBack0_0_0"
         Me.PicBack0_0_0.Size = New System.Drawing.Size(18, 16)
         Me.PicBack0_0_0.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
