@@ -28,6 +28,8 @@ Partial Public Class Form1
                         ' flash for one frame only.
                         ch_Teki1_1_V1_Val6_0_0_stf(ievm1_1_0_0, ievm1_1_0_1) = 0
                     End If
+                    Gj.Dispose()
+                    Mat.Dispose()
                 End If
             End If
         End If
@@ -44,6 +46,8 @@ Partial Public Class Form1
                         Gj.DrawImage(PicZak7y_Val2_1_Stf1_1.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V1_Val6_0_0_x(ievm1_1_0_0, ievm1_1_0_1) - 15 + 36), CInt(ch_Teki1_1_V1_Val6_0_0_y(ievm1_1_0_0, ievm1_1_0_1) - 9)), New Size(30, 18)), New Rectangle(New Point(0, 0), New Size(30, 18)), GraphicsUnit.Pixel)
                         ch_Teki1_1_V1_Val6_0_0_stf(ievm1_1_0_0, ievm1_1_0_1) = 0
                     End If
+                    Gj.Dispose()
+                    Mat.Dispose()
                 End If
             End If
         End If
@@ -60,6 +64,8 @@ Partial Public Class Form1
                         Gj.DrawImage(PicZak7y_Val3_1_Stf1_1.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V1_Val6_0_0_x(ievm1_1_0_0, ievm1_1_0_1) - 18 + 38), CInt(ch_Teki1_1_V1_Val6_0_0_y(ievm1_1_0_0, ievm1_1_0_1) - 13)), New Size(36, 26)), New Rectangle(New Point(0, 0), New Size(36, 26)), GraphicsUnit.Pixel)
                         ch_Teki1_1_V1_Val6_0_0_stf(ievm1_1_0_0, ievm1_1_0_1) = 0
                     End If
+                    Gj.Dispose()
+                    Mat.Dispose()
                 End If
             End If
         End If
@@ -76,6 +82,8 @@ Partial Public Class Form1
                         Gj.DrawImage(PicZak7y_Val4_1_Stf1_1.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V1_Val6_0_0_x(ievm1_1_0_0, ievm1_1_0_1) - 18 + 40), CInt(ch_Teki1_1_V1_Val6_0_0_y(ievm1_1_0_0, ievm1_1_0_1) - 14)), New Size(24, 28)), New Rectangle(New Point(0, 0), New Size(24, 28)), GraphicsUnit.Pixel)
                         ch_Teki1_1_V1_Val6_0_0_stf(ievm1_1_0_0, ievm1_1_0_1) = 0
                     End If
+                    Gj.Dispose()
+                    Mat.Dispose()
                 End If
             End If
         End If
@@ -92,6 +100,8 @@ Partial Public Class Form1
                         Gj.DrawImage(PicZak7y_Val5_1_Stf1_1.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V1_Val6_0_0_x(ievm1_1_0_0, ievm1_1_0_1) - 18 + 35), CInt(ch_Teki1_1_V1_Val6_0_0_y(ievm1_1_0_0, ievm1_1_0_1) - 17)), New Size(26, 34)), New Rectangle(New Point(0, 0), New Size(26, 34)), GraphicsUnit.Pixel)
                         ch_Teki1_1_V1_Val6_0_0_stf(ievm1_1_0_0, ievm1_1_0_1) = 0
                     End If
+                    Gj.Dispose()
+                    Mat.Dispose()
                 End If
             End If
         End If
@@ -108,6 +118,8 @@ Partial Public Class Form1
                         Gj.DrawImage(PicZak7y_Val6_1_Stf1_1.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V1_Val6_0_0_x(ievm1_1_0_0, ievm1_1_0_1) - 18 + 35), CInt(ch_Teki1_1_V1_Val6_0_0_y(ievm1_1_0_0, ievm1_1_0_1) - 17)), New Size(26, 34)), New Rectangle(New Point(0, 0), New Size(26, 34)), GraphicsUnit.Pixel)
                         ch_Teki1_1_V1_Val6_0_0_stf(ievm1_1_0_0, ievm1_1_0_1) = 0
                     End If
+                    Gj.Dispose()
+                    Mat.Dispose()
                 End If
             End If
         End If
@@ -140,6 +152,8 @@ Partial Public Class Form1
                                     Gj.DrawImage(PicZak7y_Val1_1_Stf1_1.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V1_Val6_0_0_x(ievm1_1_0_0, ievm1_1_0_1) - 18 + 39), CInt(ch_Teki1_1_V1_Val6_0_0_y(ievm1_1_0_0, ievm1_1_0_1) - 13)), New Size(28, 26)), New Rectangle(New Point(0, 0), New Size(28, 26)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V1_Val6_0_0_stf(ievm1_1_0_0, ievm1_1_0_1) = 0
                                 End If
+                                Gj.Dispose()
+                                Mat.Dispose()
                             End If
                         End If
                     End If
