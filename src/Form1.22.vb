@@ -38,6 +38,8 @@ Partial Public Class Form1
                                 New Rectangle(0, 0, 24, 24), GraphicsUnit.Pixel)
                                 ch_Teki1_1_V3_Val1_0_0_stf(i, j) = 0
                             End If
+                            g.Dispose()
+                            iMatrix.Dispose()
                         End If
                     End If
                 Next
@@ -336,6 +338,8 @@ Partial Public Class Form1
                                 New Rectangle(0, 0, 24, 24), GraphicsUnit.Pixel)
                                 ch_Teki1_1_V4_Val0_0_0_stf(i, j) = 0
                             End If
+                            g.Dispose()
+                            iMatrix.Dispose()
                         End If
                     End If
                 Next
@@ -366,6 +370,8 @@ Partial Public Class Form1
                                 New Rectangle(0, 0, 24, 24), GraphicsUnit.Pixel)
                                 ch_Teki1_1_V4_Val0_0_0_stf(i, j) = 0
                             End If
+                            g.Dispose()
+                            iMatrix.Dispose()
                         End If
                     End If
                 Next
