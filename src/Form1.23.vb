@@ -25,6 +25,8 @@ Partial Public Class Form1
                                 ' again.
                                 ch_Teki1_1_V5_Val0_0_0_stf(ie0, ie1) = 0
                             End If
+                            CVS.Dispose()
+                            gmx.Dispose()
                             '
                         End If
                     End If
@@ -249,6 +251,8 @@ Partial Public Class Form1
                                 CVS.DrawImage(PicZak1y_Val1_1_Stf1_1.Image, New Rectangle(New Point(ch_Teki1_1_V5_Val1_0_0_x(ie0, ie1) - 17 + 12, ch_Teki1_1_V5_Val1_0_0_y(ie0, ie1) - 12), New Size(24, 24)), New Rectangle(New Point(0, 0), New Size(24, 24)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_V5_Val1_0_0_stf(ie0, ie1) = 0
                             End If
+                            CVS.Dispose()
+                            gmx.Dispose()
                             '
                         End If
                     End If
@@ -278,6 +282,8 @@ Partial Public Class Form1
                                 CVS.DrawImage(PicZak1y_Val1_1_Stf1_1.Image, New Rectangle(New Point(ch_Teki1_1_V5_Val1_0_0_x(ie0, ie1) - 17 + 12, ch_Teki1_1_V5_Val1_0_0_y(ie0, ie1) - 12), New Size(24, 24)), New Rectangle(New Point(0, 0), New Size(24, 24)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_V5_Val1_0_0_stf(ie0, ie1) = 0
                             End If
+                            CVS.Dispose()
+                            gmx.Dispose()
                             '
                         End If
                     End If
