@@ -116,6 +116,8 @@ Partial Public Class Form1
                                 g.DrawImage(PicZak1y_Val1_1_Stf1_1.Image, New Rectangle(New Point(ch_Teki1_1_V7_Val0_0_0_x(ie0, ie1) - 17 + (24 / 2), ch_Teki1_1_V7_Val0_0_0_y(ie0, ie1) - (24 / 2)), New Size(24, 24)), New Rectangle(New Point(0, 0), New Size(24, 24)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_V7_Val0_0_0_stf(ie0, ie1) = 0
                             End If
+                            g.Dispose()
+                            m.Dispose()
                         End If
                     End If
                 Next
@@ -137,6 +139,8 @@ Partial Public Class Form1
                                 g.DrawImage(PicZak1y_Val1_1_Stf1_1.Image, New Rectangle(New Point(ch_Teki1_1_V7_Val0_0_0_x(ie0, ie1) - 17 + (24 / 2), ch_Teki1_1_V7_Val0_0_0_y(ie0, ie1) - (24 / 2)), New Size(24, 24)), New Rectangle(New Point(0, 0), New Size(24, 24)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_V7_Val0_0_0_stf(ie0, ie1) = 0
                             End If
+                            g.Dispose()
+                            m.Dispose()
                         End If
                     End If
                 Next
@@ -157,6 +161,8 @@ Partial Public Class Form1
                                 g.DrawImage(PicZak1y_Val1_1_Stf1_1.Image, New Rectangle(New Point(ch_Teki1_1_V7_Val0_0_0_x(ie0, ie1) - 17 + (24 / 2), ch_Teki1_1_V7_Val0_0_0_y(ie0, ie1) - (24 / 2)), New Size(24, 24)), New Rectangle(New Point(0, 0), New Size(24, 24)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_V7_Val0_0_0_stf(ie0, ie1) = 0
                             End If
+                            g.Dispose()
+                            m.Dispose()
                         End If
                     End If
                 Next
