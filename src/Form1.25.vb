@@ -35,6 +35,8 @@ Partial Public Class Form1
                                 g.DrawImage(PicZak1y_Val1_1_Stf1_1.Image, New Rectangle(New Point(ch_Teki1_1_Dt_V1_Val0_0_0_x(ie0, ie1) - 17.0 + 12.0, ch_Teki1_1_Dt_V1_Val0_0_0_y(ie0, ie1) - 12.0), New Size(24, 24)), New Rectangle(New Point(0, 0), New Size(24, 24)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_Dt_V1_Val0_0_0_stf(ie0, ie1) = 0
                             End If
+                            g.Dispose()
+                            GrpX0.Dispose()
                         End If
                     End If
                 Next
@@ -53,6 +55,8 @@ Partial Public Class Form1
                                 g.DrawImage(PicZak1y_Val1_1_Stf1_1.Image, New Rectangle(New Point(ch_Teki1_1_Dt_V1_Val0_0_0_x(ie0, ie1) - 17.0 + 12.0, ch_Teki1_1_Dt_V1_Val0_0_0_y(ie0, ie1) - 12.0), New Size(24, 24)), New Rectangle(New Point(0, 0), New Size(24, 24)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_Dt_V1_Val0_0_0_stf(ie0, ie1) = 0
                             End If
+                            g.Dispose()
+                            GrpX0.Dispose()
                         End If
                     End If
                 Next
@@ -71,6 +75,8 @@ Partial Public Class Form1
                                 g.DrawImage(PicZak1y_Val1_1_Stf1_1.Image, New Rectangle(New Point(ch_Teki1_1_Dt_V1_Val0_0_0_x(ie0, ie1) - 17.0 + 12.0, ch_Teki1_1_Dt_V1_Val0_0_0_y(ie0, ie1) - 12.0), New Size(24, 24)), New Rectangle(New Point(0, 0), New Size(24, 24)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_Dt_V1_Val0_0_0_stf(ie0, ie1) = 0
                             End If
+                            g.Dispose()
+                            GrpX0.Dispose()
                         End If
                     End If
                 Next
@@ -89,6 +95,8 @@ Partial Public Class Form1
                                 g.DrawImage(PicZak1y_Val1_1_Stf1_1.Image, New Rectangle(New Point(ch_Teki1_1_Dt_V1_Val0_0_0_x(ie0, ie1) - 17.0 + 12.0, ch_Teki1_1_Dt_V1_Val0_0_0_y(ie0, ie1) - 12.0), New Size(24, 24)), New Rectangle(New Point(0, 0), New Size(24, 24)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_Dt_V1_Val0_0_0_stf(ie0, ie1) = 0
                             End If
+                            g.Dispose()
+                            GrpX0.Dispose()
                         End If
                     End If
                 Next
@@ -266,6 +274,8 @@ Partial Public Class Form1
                                 g.DrawImage(PicZak1y_Val1_1_Stf1_1.Image, New Rectangle(New Point(ch_Teki1_1_Dt_V1_Val1_0_0_x(ie0, ie1) - 17.0 + 12.0, ch_Teki1_1_Dt_V1_Val1_0_0_y(ie0, ie1) - 12.0), New Size(24, 24)), New Rectangle(New Point(0, 0), New Size(24, 24)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_Dt_V1_Val1_0_0_stf(ie0, ie1) = 0
                             End If
+                            g.Dispose()
+                            GrpX0.Dispose()
                         End If
                     End If
                 Next
