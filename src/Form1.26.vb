@@ -105,6 +105,9 @@ Partial Public Class Form1
 
                             End If
 
+                            myGrp.Dispose()
+                            myMtx.Dispose()
+
                         End If
                     End If
 
@@ -130,6 +133,9 @@ Partial Public Class Form1
                                 ch_Teki1_1_Dw_V1_Val0_0_0_stf(ie0, ie1) = 0
 
                             End If
+
+                            myGrp.Dispose()
+                            myMtx.Dispose()
 
                         End If
                     End If
@@ -169,6 +175,9 @@ Partial Public Class Form1
                                 ch_Teki1_1_Dw_V1_Val0_0_0_stf(ie0, ie1) = 0
 
                             End If
+
+                            myGrp.Dispose()
+                            myMtx.Dispose()
 
                         End If
                     End If
@@ -391,6 +400,9 @@ Partial Public Class Form1
                                 ch_Teki1_1_Ut_V1_Val1_0_0_stf(ie0, ie1) = 0
 
                             End If
+
+                            myGrp.Dispose()
+                            myMtx.Dispose()
 
                         End If
                     End If
