@@ -109,6 +109,8 @@ Partial Public Class Form1
                                 gg_Painter.DrawImage(PicZak1y_Val1_1_Stf1_1.Image, New Rectangle(New Point(ch_Teki1_1_Uw_V1_Val0_0_0_x(i, j) - 17 + 12, ch_Teki1_1_Uw_V1_Val0_0_0_y(i, j) - 12), New Size(24, 24)), New Rectangle(0, 0, 24, 24), GraphicsUnit.Pixel)
                                 ch_Teki1_1_Uw_V1_Val0_0_0_stf(i, j) = 0
                             End If
+                            gg_Painter.Dispose()
+                            gg_Matrix.Dispose()
 
                         End If
                     End If
@@ -134,6 +136,8 @@ Partial Public Class Form1
                                 gg_Painter1.DrawImage(PicZak1y_Val1_1_Stf1_1.Image, New Rectangle(New Point(ch_Teki1_1_Uw_V1_Val0_0_0_x(i, j) - 17 + 12, ch_Teki1_1_Uw_V1_Val0_0_0_y(i, j) - 12), New Size(24, 24)), New Rectangle(0, 0, 24, 24), GraphicsUnit.Pixel)
                                 ch_Teki1_1_Uw_V1_Val0_0_0_stf(i, j) = 0
                             End If
+                            gg_Painter1.Dispose()
+                            gg_Matrix1.Dispose()
                         End If
                     End If
                 Next
@@ -306,6 +310,8 @@ Partial Public Class Form1
                                 gg_Painter.DrawImage(PicZak1y_Val1_1_Stf1_1.Image, New Rectangle(New Point(ch_Teki1_1_Uw_V1_Val1_0_0_x(i, j) - 17 + 12, ch_Teki1_1_Uw_V1_Val1_0_0_y(i, j) - 12), New Size(24, 24)), New Rectangle(0, 0, 24, 24), GraphicsUnit.Pixel)
                                 ch_Teki1_1_Uw_V1_Val1_0_0_stf(i, j) = 0
                             End If
+                            gg_Painter.Dispose()
+                            gg_Matrix.Dispose()
 
                         End If
                     End If
