@@ -222,6 +222,8 @@ Partial Public Class Form1
 
                                 ch_Teki1_1_Bw_U_V1_Val0_0_0_stf(i, j) = 0
                             End If
+                            g0.Dispose()
+                            m_mat.Dispose()
 
                         End If
 
@@ -260,6 +262,8 @@ Partial Public Class Form1
 
                                 ch_Teki1_1_Bw_U_V1_Val0_0_0_stf(i, j) = 0
                             End If
+                            g0.Dispose()
+                            m_mat.Dispose()
 
                         End If
 
@@ -298,6 +302,8 @@ Partial Public Class Form1
 
                                 ch_Teki1_1_Bw_U_V1_Val0_0_0_stf(i, j) = 0
                             End If
+                            g0.Dispose()
+                            m_mat.Dispose()
 
                         End If
 
@@ -336,6 +342,8 @@ Partial Public Class Form1
 
                                 ch_Teki1_1_Bw_U_V1_Val0_0_0_stf(i, j) = 0
                             End If
+                            g0.Dispose()
+                            m_mat.Dispose()
 
                         End If
 
@@ -375,6 +383,8 @@ Partial Public Class Form1
 
                                 ch_Teki1_1_Bw_U_V1_Val0_0_0_stf(i, j) = 0
                             End If
+                            g0.Dispose()
+                            m_mat.Dispose()
 
                         End If
 
