@@ -137,6 +137,8 @@ Partial Public Class Form1
                                 gr.DrawImage(PicZak1y_Val1_1_Stf1_1.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Bw_U_V1_Val1_0_0_x(ie0, ie1) - 34 / 2 + 12), CInt(ch_Teki1_1_Bw_U_V1_Val1_0_0_y(ie0, ie1) - 24 / 2)), New Size(24, 24)), New Rectangle(New Point(0, 0), New Size(24, 24)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_Bw_U_V1_Val1_0_0_stf(ie0, ie1) = 0
                             End If
+                            gr.Dispose()
+                            g.Dispose()
 
                         End If
                     End If
@@ -162,6 +164,8 @@ Partial Public Class Form1
                                 gr.DrawImage(PicZak1y_Val1_1_Stf1_1.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Bw_U_V1_Val1_0_0_x(ie0, ie1) - 34 / 2 + 12), CInt(ch_Teki1_1_Bw_U_V1_Val1_0_0_y(ie0, ie1) - 24 / 2)), New Size(24, 24)), New Rectangle(New Point(0, 0), New Size(24, 24)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_Bw_U_V1_Val1_0_0_stf(ie0, ie1) = 0
                             End If
+                            gr.Dispose()
+                            g.Dispose()
 
                         End If
                     End If
@@ -189,6 +193,8 @@ Partial Public Class Form1
                                 gr.DrawImage(PicZak1y_Val1_1_Stf1_1.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Bw_U_V1_Val1_0_0_x(ie0, ie1) - 34 / 2 + 12), CInt(ch_Teki1_1_Bw_U_V1_Val1_0_0_y(ie0, ie1) - 24 / 2)), New Size(24, 24)), New Rectangle(New Point(0, 0), New Size(24, 24)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_Bw_U_V1_Val1_0_0_stf(ie0, ie1) = 0
                             End If
+                            gr.Dispose()
+                            g.Dispose()
 
                         End If
                     End If
