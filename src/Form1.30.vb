@@ -210,6 +210,8 @@ Partial Public Class Form1
 
                                 ch_Teki1_1_Bw_D_V1_Val0_0_0_stf(ie0, ie1) = 0
                             End If
+                            g.Dispose()
+                            m.Dispose()
                         End If
                     End If
                 Next ie1
@@ -238,6 +240,8 @@ Partial Public Class Form1
 
                                 ch_Teki1_1_Bw_D_V1_Val0_0_0_stf(ie0, ie1) = 0
                             End If
+                            g.Dispose()
+                            m.Dispose()
                         End If
                     End If
                 Next ie1
@@ -266,6 +270,8 @@ Partial Public Class Form1
 
                                 ch_Teki1_1_Bw_D_V1_Val0_0_0_stf(ie0, ie1) = 0
                             End If
+                            g.Dispose()
+                            m.Dispose()
                         End If
                     End If
                 Next ie1
@@ -298,6 +304,8 @@ Partial Public Class Form1
 
                                 ch_Teki1_1_Bw_D_V1_Val0_0_0_stf(ie0, ie1) = 0
                             End If
+                            g1.Dispose()
+                            m1.Dispose()
                         End If
                     End If
                 Next ie1
