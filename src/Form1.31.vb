@@ -119,6 +119,8 @@ Partial Public Class Form1
                                 g.DrawImage(PicZak1y_Val1_1_Stf1_1.Image, (New Rectangle(New Point(ch_Teki1_1_Bw_D_V1_Val1_0_0_x(i, j) - 17 + 12, ch_Teki1_1_Bw_D_V1_Val1_0_0_y(i, j) - 12), New Size(12 * 2, 12 * 2))), (New Rectangle(New Point(0, 0), New Size(12 * 2, 12 * 2))), GraphicsUnit.Pixel)
                                 ch_Teki1_1_Bw_D_V1_Val1_0_0_stf(i, j) = 0
                             End If
+                            g.Dispose()
+                            m.Dispose()
 
                         End If
 
@@ -142,6 +144,8 @@ Partial Public Class Form1
                                 g.DrawImage(PicZak1y_Val1_1_Stf1_1.Image, (New Rectangle(New Point(ch_Teki1_1_Bw_D_V1_Val1_0_0_x(i, j) - 17 + 12, ch_Teki1_1_Bw_D_V1_Val1_0_0_y(i, j) - 12), New Size(12 * 2, 12 * 2))), (New Rectangle(New Point(0, 0), New Size(12 * 2, 12 * 2))), GraphicsUnit.Pixel)
                                 ch_Teki1_1_Bw_D_V1_Val1_0_0_stf(i, j) = 0
                             End If
+                            g.Dispose()
+                            m.Dispose()
 
                         End If
 
@@ -165,6 +169,8 @@ Partial Public Class Form1
                                 g.DrawImage(PicZak1y_Val1_1_Stf1_1.Image, (New Rectangle(New Point(ch_Teki1_1_Bw_D_V1_Val1_0_0_x(i, j) - 17 + 12, ch_Teki1_1_Bw_D_V1_Val1_0_0_y(i, j) - 12), New Size(12 * 2, 12 * 2))), (New Rectangle(New Point(0, 0), New Size(12 * 2, 12 * 2))), GraphicsUnit.Pixel)
                                 ch_Teki1_1_Bw_D_V1_Val1_0_0_stf(i, j) = 0
                             End If
+                            g.Dispose()
+                            m.Dispose()
 
                         End If
 
@@ -345,6 +351,8 @@ Partial Public Class Form1
                                 g.DrawImage(PicZak1y_Val1_1_Stf1_1.Image, (New Rectangle(New Point(ch_Teki1_1_Dw_V5_Val0_0_0_x(i, j) - 17 + 12, ch_Teki1_1_Dw_V5_Val0_0_0_y(i, j) - 12), New Size(12 * 2, 12 * 2))), (New Rectangle(New Point(0, 0), New Size(12 * 2, 12 * 2))), GraphicsUnit.Pixel)
                                 ch_Teki1_1_Dw_V5_Val0_0_0_stf(i, j) = 0
                             End If
+                            g.Dispose()
+                            m.Dispose()
 
                         End If
 
