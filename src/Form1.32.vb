@@ -292,6 +292,8 @@ Partial Public Class Form1
                                 ' reaches 100.
                                 ch_Teki1_1_Uw_V5_Val0_0_0_stf(i0, i1) = 0
                             End If
+                            gra.Dispose()
+                            mtx.Dispose()
                             '＜内部＞
                         End If
                     End If
