@@ -116,11 +116,14 @@ Partial Public Class Form1
             ' It grows from the centre by 35.6 by 20 pixels per frame, about 16:9. At t=35 it is
             ' 1246 by 700 at (17,10), one step short of the full screen drawn from frame 37.
             g.DrawImage(ImageCg, CInt(640 - 17.8 * (m_GameTime - (1 + Suu200))), CInt(360 - 10 * (m_GameTime - (1 + Suu200))), CInt(35.6 * (m_GameTime - (1 + Suu200))), 20 * (m_GameTime - (1 + Suu200)))
+            g.Dispose()
+            e1.Dispose()
         End If
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
             Dim g As Graphics
             g = Graphics.FromImage(CanvasWork)
             g.DrawImage(ImageCg, 0, 0, B1280, B720)
+            g.Dispose()
         End If
         If m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200 Then
             Dim g As Graphics
@@ -131,6 +134,8 @@ Partial Public Class Form1
             g.Transform = e1
             ' It shrinks toward the centre at the spin-in rate. At t=36 the height reaches 0.
             g.DrawImage(ImageCg, CInt(17.8 * (m_GameTime - (164 + Suu200))), CInt(10 * (m_GameTime - (164 + Suu200))), CInt(1280 - 35.6 * (m_GameTime - (164 + Suu200))), B720 - 20 * (m_GameTime - (164 + Suu200)))
+            g.Dispose()
+            e1.Dispose()
         End If
     End Sub
 
@@ -149,6 +154,7 @@ Partial Public Class Form1
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
                 g.FillRectangle(Brushes.Black, 0, 0, B1280, B720)
+                g.Dispose()
             End If
             ' Five 200-frame slots follow, each a background and then an overlay. The offset
             ' passed (8000, 8200, ...) is the slot start, so the overlay's own timing counts from
@@ -157,30 +163,35 @@ Partial Public Class Form1
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicAmi0_0_0.Image, 0, 0, B1280, B720)
+                g.Dispose()
                 Draw_2DTextCg1_1_1(CanvasWork, PicTx1_2DShootingCg00.Image, 8000)
             End If
             If m_GameTime >= 8000 + 201 And m_GameTime <= 8000 + 400 Then
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicAmi1_0_0.Image, 0, 0, B1280, B720)
+                g.Dispose()
                 DisplayEndCg1_1_Ptn(CanvasWork, PicEndCg01.Image, 8200)
             End If
             If m_GameTime >= 8000 + 401 And m_GameTime <= 8000 + 600 Then
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicAmi2_0_0.Image, 0, 0, B1280, B720)
+                g.Dispose()
                 DisplayEndCg1_1_Ptn(CanvasWork, PicEndCg02.Image, 8400)
             End If
             If m_GameTime >= 8000 + 601 And m_GameTime <= 8000 + 800 Then
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicAmi3_0_0.Image, 0, 0, B1280, B720)
+                g.Dispose()
                 DisplayEndCg1_1_Ptn(CanvasWork, PicEndCg03.Image, 8600)
             End If
             If m_GameTime >= 8000 + 801 And m_GameTime <= 8000 + 1000 Then
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicAmi4_0_0.Image, 0, 0, B1280, B720)
+                g.Dispose()
                 Draw_2DTextCg1_1_1(CanvasWork, PicTx1_EndCg00.Image, 8800)
             End If
         End If
@@ -200,6 +211,7 @@ Partial Public Class Form1
             Dim g As Graphics
             g = Graphics.FromImage(CanvasWork)
             g.DrawImage(ImageCg2, CInt(340), CInt(60), CInt(600), CInt(600))
+            g.Dispose()
         End If
         If m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200 Then
             Dim g As Graphics
@@ -210,6 +222,8 @@ Partial Public Class Form1
             ' Moving by half the shrink (8.3 of 16.6) keeps the centre at 640,360. At t=36 the
             ' picture is about 2 pixels wide.
             g.DrawImage(ImageCg2, CInt(340 + 8.3 * (m_GameTime - (164 + Suu200))), CInt(60 + 8.3 * (m_GameTime - (164 + Suu200))), CInt(600 - 16.6 * (m_GameTime - (164 + Suu200))), CInt(600 - 16.6 * (m_GameTime - (164 + Suu200))))
+            g.Dispose()
+            e1.Dispose()
         End If
         If m_GameTime >= 1 + Suu200 And m_GameTime <= 36 + Suu200 Then
             Dim g As Graphics
@@ -220,11 +234,14 @@ Partial Public Class Form1
             ' The square grows from the centre by 16.6 per frame. At t=35 it is 581 wide, and
             ' frame 37 snaps it to 600.
             g.DrawImage(ImageCg1, CInt(640 - 8.3 * (m_GameTime - (1 + Suu200))), CInt(360 - 8.3 * (m_GameTime - (1 + Suu200))), CInt(16.6 * (m_GameTime - (1 + Suu200))), CInt(16.6 * (m_GameTime - (1 + Suu200))))
+            g.Dispose()
+            e1.Dispose()
         End If
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 50 + Suu200 Then
             Dim g As Graphics
             g = Graphics.FromImage(CanvasWork)
             g.DrawImage(ImageCg1, CInt(340), CInt(60), CInt(600), CInt(600))
+            g.Dispose()
         End If
         ' It slides 70 pixels per frame sideways or 50 vertically, and by frame 70 (t=19) it is
         ' fully off the canvas. For example, moving left gives x = 340 - 1330 = -990. M_St 0 is
@@ -234,21 +251,25 @@ Partial Public Class Form1
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
                 g.DrawImage(ImageCg1, CInt(340 - 70 * (m_GameTime - (51 + Suu200))), CInt(60), CInt(600), CInt(600))
+                g.Dispose()
             End If
             If M_St = 1 Then
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
                 g.DrawImage(ImageCg1, CInt(340), CInt(60 - 50 * (m_GameTime - (51 + Suu200))), CInt(600), CInt(600))
+                g.Dispose()
             End If
             If M_St = 2 Then
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
                 g.DrawImage(ImageCg1, CInt(340 + 70 * (m_GameTime - (51 + Suu200))), CInt(60), CInt(600), CInt(600))
+                g.Dispose()
             End If
             If M_St = 3 Then
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
                 g.DrawImage(ImageCg1, CInt(340), CInt(60 + 50 * (m_GameTime - (51 + Suu200))), CInt(600), CInt(600))
+                g.Dispose()
             End If
         End If
     End Sub
@@ -267,9 +288,11 @@ Partial Public Class Form1
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
                 g.FillRectangle(Brushes.Black, 0, 0, B1280, B720)
+                g.Dispose()
 
                 g = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicAmi4_0_0.Image, 0, 0, B1280, B720)
+                g.Dispose()
             End If
             If m_GameTime >= 9000 + 1 And m_GameTime <= 9000 + 200 Then
                 Draw_2DTextCg1_1_1(CanvasWork, PicTx1_CdCg00.Image, 9000)
@@ -320,10 +343,12 @@ Partial Public Class Form1
                     ' Next(20) - Next(20) gives a jitter of -19 to 19 on each axis. The -177
                     ' roughly centres the 360-wide image on Px.
                     g.DrawImage(ImageCg1, CInt(ch_StaffRoll1_1_Px - 177 + R0.Next(20) - R0.Next(20)), CInt(ch_StaffRoll1_1_Py + 160 * h + (-54 + 6) + R0.Next(20) - R0.Next(20)), 360, 120)
+                    g.Dispose()
                 Else
                     Dim g As Graphics
                     g = Graphics.FromImage(CanvasWork)
                     g.DrawImage(ImageCg1, CInt(ch_StaffRoll1_1_Px - 177), CInt(ch_StaffRoll1_1_Py + 160 * h + (-54 + 6)), 360, 120)
+                    g.Dispose()
                 End If
             Next
         End If
@@ -345,10 +370,12 @@ Partial Public Class Form1
                     Dim g As Graphics
                     g = Graphics.FromImage(CanvasWork)
                     g.DrawImage(ImageCg1, CInt(ch_StaffRoll1_1_Px - 177 + R0.Next(20) - R0.Next(20)), CInt(ch_StaffRoll1_1_Py + 160 * h + (-54 + 6) + R0.Next(20) - R0.Next(20)), 360, 120)
+                    g.Dispose()
                 Else
                     Dim g As Graphics
                     g = Graphics.FromImage(CanvasWork)
                     g.DrawImage(ImageCg1, CInt(ch_StaffRoll1_1_Px - 177), CInt(ch_StaffRoll1_1_Py + 160 * h + (-54 + 6)), 360, 120)
+                    g.Dispose()
                 End If
             Next
         End If
@@ -370,10 +397,12 @@ Partial Public Class Form1
                     Dim g As Graphics
                     g = Graphics.FromImage(CanvasWork)
                     g.DrawImage(ImageCg1, CInt(ch_StaffRoll1_1_Px - 177 + R0.Next(20) - R0.Next(20)), CInt(ch_StaffRoll1_1_Py + 160 * h + (-54 + 6) + R0.Next(20) - R0.Next(20)), 360, 120)
+                    g.Dispose()
                 Else
                     Dim g As Graphics
                     g = Graphics.FromImage(CanvasWork)
                     g.DrawImage(ImageCg1, CInt(ch_StaffRoll1_1_Px - 177), CInt(ch_StaffRoll1_1_Py + 160 * h + (-54 + 6)), 360, 120)
+                    g.Dispose()
                 End If
             Next
         End If
