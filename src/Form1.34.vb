@@ -17,11 +17,13 @@ Partial Public Class Form1
 			If m_GameTime >= 10601 And m_GameTime <= 18230 Then
 				' The black fill clears the previous frame, so any area the two background copies
 				' leave uncovered shows black instead of stale pixels.
-				System.Drawing.Graphics.FromImage(CanvasWork).FillRectangle(System.Drawing.Brushes.Black, 0, 0, B1280, B720)
-				' Two copies, each B1280 by B720, are placed B1280 apart horizontally so they join
-				' edge to edge. ch_Back0_0_0_Px moves both copies together.
-				System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicAmi4_0_0.Image, ch_Back0_0_0_Px, ch_Back0_0_0_Py, B1280, B720) '4:0:0
-				System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicAmi4_0_0.Image, ch_Back0_0_0_Px + B1280, ch_Back0_0_0_Py, B1280, B720) '4:0:0
+				Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+					g.FillRectangle(System.Drawing.Brushes.Black, 0, 0, B1280, B720)
+					' Two copies, each B1280 by B720, are placed B1280 apart horizontally so they join
+					' edge to edge. ch_Back0_0_0_Px moves both copies together.
+					g.DrawImage(PicAmi4_0_0.Image, ch_Back0_0_0_Px, ch_Back0_0_0_Py, B1280, B720) '4:0:0
+					g.DrawImage(PicAmi4_0_0.Image, ch_Back0_0_0_Px + B1280, ch_Back0_0_0_Py, B1280, B720) '4:0:0
+				End Using
 
 				' Enemies are drawn after the background and before the credits, so the credit
 				' text lies on top of them.
@@ -169,6 +171,9 @@ Partial Public Class Form1
 						Dim p23 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
 						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("(c)2025  STARGLIDE", f, ForeColor, p23)
 					End If
+					f.Dispose()
+					f2.Dispose()
+					ForeColor.Dispose()
 				End If
 
 				' This block uses the same rows, offsets and jitter bands as ship 1. Any change to
@@ -284,6 +289,9 @@ Partial Public Class Form1
 						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("(c)2025  STARGLIDE", f, ForeColor, p23)
 					End If
 
+					f.Dispose()
+					f2.Dispose()
+					ForeColor.Dispose()
 				End If
 				' This block uses the same rows, offsets and jitter bands as ships 1 and 2. Only
 				' the portrait and the cyan colour differ.
@@ -397,6 +405,9 @@ Partial Public Class Form1
 						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("(c)2025  STARGLIDE", f, ForeColor, p23)
 					End If
 
+					f.Dispose()
+					f2.Dispose()
+					ForeColor.Dispose()
 				End If
 				' X stays at 390 and only Y moves. This step sits outside the ship blocks, so the
 				' timeline runs the same for every m_Jiki_No.
