@@ -100,6 +100,9 @@ Partial Public Class Form1
                 ' Entry 20 is m_Score - 9500. When m_Score is below 9500, the lower entries print
                 ' negative values, e.g. 3000 gives -6500 here.
                 cg.DrawString("Sc-No-20 : " & Str(m_Score - 9500), f, sb, p)
+                sb.Dispose()
+                f.Dispose()
+                cg.Dispose()
 
             End If
 
