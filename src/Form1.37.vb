@@ -27,36 +27,42 @@ Partial Public Class Form1
                 .DrawImage(PicJikiSuu123.Image,
                            New Rectangle(New Point(100, 22), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)),
                     GraphicsUnit.Pixel)
+                .Dispose()
             End With
 
             With System.Drawing.Graphics.FromImage(CanvasWork)
                 .DrawImage(PicJikiSuu123.Image,
                            New Rectangle(New Point(120, 22), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)),
                     GraphicsUnit.Pixel)
+                .Dispose()
             End With
 
             With System.Drawing.Graphics.FromImage(CanvasWork)
                 .DrawImage(PicJikiSuu123.Image,
                            New Rectangle(New Point(140, 22), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)),
                     GraphicsUnit.Pixel)
+                .Dispose()
             End With
 
             With System.Drawing.Graphics.FromImage(CanvasWork)
                 .DrawImage(PicJikiSuu123.Image,
                            New Rectangle(New Point(160, 22), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)),
                     GraphicsUnit.Pixel)
+                .Dispose()
             End With
 
             With System.Drawing.Graphics.FromImage(CanvasWork)
                 .DrawImage(PicJikiSuu123.Image,
                            New Rectangle(New Point(180, 22), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)),
                     GraphicsUnit.Pixel)
+                .Dispose()
             End With
 
             With System.Drawing.Graphics.FromImage(CanvasWork)
                 .DrawImage(PicJikiSuu123.Image,
                            New Rectangle(New Point(200, 22), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)),
                     GraphicsUnit.Pixel)
+                .Dispose()
             End With
 
         End If
@@ -66,24 +72,28 @@ Partial Public Class Form1
                 .DrawImage(PicJikiSuu123.Image,
                            New Rectangle(New Point(100, 22), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)),
                     GraphicsUnit.Pixel)
+                .Dispose()
             End With
 
             With System.Drawing.Graphics.FromImage(CanvasWork)
                 .DrawImage(PicJikiSuu123.Image,
                            New Rectangle(New Point(120, 22), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)),
                     GraphicsUnit.Pixel)
+                .Dispose()
             End With
 
             With System.Drawing.Graphics.FromImage(CanvasWork)
                 .DrawImage(PicJikiSuu123.Image,
                            New Rectangle(New Point(140, 22), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)),
                     GraphicsUnit.Pixel)
+                .Dispose()
             End With
 
             With System.Drawing.Graphics.FromImage(CanvasWork)
                 .DrawImage(PicJikiSuu123.Image,
                            New Rectangle(New Point(160, 22), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)),
                     GraphicsUnit.Pixel)
+                .Dispose()
             End With
 
 
@@ -91,6 +101,7 @@ Partial Public Class Form1
                 .DrawImage(PicJikiSuu123.Image,
                            New Rectangle(New Point(180, 22), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)),
                     GraphicsUnit.Pixel)
+                .Dispose()
             End With
         End If
 
@@ -99,24 +110,28 @@ Partial Public Class Form1
                 .DrawImage(PicJikiSuu123.Image,
                            New Rectangle(New Point(100, 22), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)),
                     GraphicsUnit.Pixel)
+                .Dispose()
             End With
 
             With System.Drawing.Graphics.FromImage(CanvasWork)
                 .DrawImage(PicJikiSuu123.Image,
                            New Rectangle(New Point(120, 22), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)),
                     GraphicsUnit.Pixel)
+                .Dispose()
             End With
 
             With System.Drawing.Graphics.FromImage(CanvasWork)
                 .DrawImage(PicJikiSuu123.Image,
                            New Rectangle(New Point(140, 22), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)),
                     GraphicsUnit.Pixel)
+                .Dispose()
             End With
 
             With System.Drawing.Graphics.FromImage(CanvasWork)
                 .DrawImage(PicJikiSuu123.Image,
                            New Rectangle(New Point(160, 22), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)),
                     GraphicsUnit.Pixel)
+                .Dispose()
             End With
         End If
 
@@ -125,18 +140,21 @@ Partial Public Class Form1
                 .DrawImage(PicJikiSuu123.Image,
                            New Rectangle(New Point(100, 22), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)),
                     GraphicsUnit.Pixel)
+                .Dispose()
             End With
 
             With System.Drawing.Graphics.FromImage(CanvasWork)
                 .DrawImage(PicJikiSuu123.Image,
                            New Rectangle(New Point(120, 22), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)),
                     GraphicsUnit.Pixel)
+                .Dispose()
             End With
 
             With System.Drawing.Graphics.FromImage(CanvasWork)
                 .DrawImage(PicJikiSuu123.Image,
                            New Rectangle(New Point(140, 22), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)),
                     GraphicsUnit.Pixel)
+                .Dispose()
             End With
         End If
 
@@ -147,12 +165,14 @@ Partial Public Class Form1
                 .DrawImage(PicJikiSuu123.Image,
                            New Rectangle(New Point(100, 22), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)),
                     GraphicsUnit.Pixel)
+                .Dispose()
             End With
 
             With System.Drawing.Graphics.FromImage(CanvasWork)
                 .DrawImage(PicJikiSuu123.Image,
                            New Rectangle(New Point(120, 22), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)),
                     GraphicsUnit.Pixel)
+                .Dispose()
             End With
 
         End If
@@ -162,6 +182,7 @@ Partial Public Class Form1
                 .DrawImage(PicJikiSuu123.Image,
                            New Rectangle(New Point(100, 22), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)),
                     GraphicsUnit.Pixel)
+                .Dispose()
             End With
         End If
 
@@ -172,7 +193,11 @@ Partial Public Class Form1
             Dim p_Font As New Font("Geneva", 6, FontStyle.Bold)
             Dim p_Brush As New SolidBrush(Color.Yellow)
             Dim p_Point As New Point(52, 26)
-            If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then System.Drawing.Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ", p_Font, p_Brush, p_Point)
+            Dim p_Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+            If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then p_Graphics.DrawString("JIKI SUU : ", p_Font, p_Brush, p_Point)
+            p_Graphics.Dispose()
+            p_Brush.Dispose()
+            p_Font.Dispose()
 
         End If
         If m_Jiki_No = 2 Then
@@ -180,7 +205,11 @@ Partial Public Class Form1
             Dim p_Font As New Font("Geneva", 6, FontStyle.Bold)
             Dim p_Brush As New SolidBrush(Color.OrangeRed)
             Dim p_Point As New Point(52, 26)
-            If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then System.Drawing.Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ", p_Font, p_Brush, p_Point)
+            Dim p_Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+            If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then p_Graphics.DrawString("JIKI SUU : ", p_Font, p_Brush, p_Point)
+            p_Graphics.Dispose()
+            p_Brush.Dispose()
+            p_Font.Dispose()
 
         End If
         If m_Jiki_No = 3 Then
@@ -188,7 +217,11 @@ Partial Public Class Form1
             Dim p_Font As New Font("Geneva", 6, FontStyle.Bold)
             Dim p_Brush As New SolidBrush(Color.Cyan)
             Dim p_Point As New Point(52, 26)
-            If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then System.Drawing.Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ", p_Font, p_Brush, p_Point)
+            Dim p_Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+            If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then p_Graphics.DrawString("JIKI SUU : ", p_Font, p_Brush, p_Point)
+            p_Graphics.Dispose()
+            p_Brush.Dispose()
+            p_Font.Dispose()
 
         End If
 
@@ -206,20 +239,25 @@ Partial Public Class Form1
 
         If m_Jiki_No = 1 Then
 
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicText_Score_1_10.Image, New Rectangle(New Point(6, 4), New Size(100, 20)), New Rectangle(New Point(0, 0), New Size(100, 20)), GraphicsUnit.Pixel)
+            Dim p_Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+            p_Graphics.DrawImage(PicText_Score_1_10.Image, New Rectangle(New Point(6, 4), New Size(100, 20)), New Rectangle(New Point(0, 0), New Size(100, 20)), GraphicsUnit.Pixel)
 
             Dim p_Font = New Font("Geneva", 14, FontStyle.Bold)
             Dim p_Brush = New SolidBrush(Color.Yellow)
             Dim p_Point = New Point(124, 2)
             ' Str puts a leading space before non-negative numbers, which the x = 124 position
             ' sits next to.
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawString(Str(m_Score), p_Font, p_Brush, p_Point)
+            p_Graphics.DrawString(Str(m_Score), p_Font, p_Brush, p_Point)
 
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicText_HiScore_1_10.Image, New Rectangle(New Point(360, 4), New Size(124, 20)), New Rectangle(New Point(0, 0), New Size(124, 20)), GraphicsUnit.Pixel)
+            p_Graphics.DrawImage(PicText_HiScore_1_10.Image, New Rectangle(New Point(360, 4), New Size(124, 20)), New Rectangle(New Point(0, 0), New Size(124, 20)), GraphicsUnit.Pixel)
 
             Dim p_Brush_HiScore = New SolidBrush(Color.Yellow)
             Dim p_Point_HiScore = New Point(500, 2)
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawString(Str(m_HiScore), p_Font, p_Brush_HiScore, p_Point_HiScore)
+            p_Graphics.DrawString(Str(m_HiScore), p_Font, p_Brush_HiScore, p_Point_HiScore)
+            p_Brush_HiScore.Dispose()
+            p_Brush.Dispose()
+            p_Font.Dispose()
+            p_Graphics.Dispose()
         End If
 
 
@@ -227,34 +265,44 @@ Partial Public Class Form1
 
             ' Ship 2 reads the second caption row. The font from this block is reused for the high
             ' score.
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicText_Score_1_10.Image, New Rectangle(New Point(6, 4), New Size(100, 20)), New Rectangle(New Point(0, 20), New Size(100, 20)), GraphicsUnit.Pixel)
+            Dim p_Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+            p_Graphics.DrawImage(PicText_Score_1_10.Image, New Rectangle(New Point(6, 4), New Size(100, 20)), New Rectangle(New Point(0, 20), New Size(100, 20)), GraphicsUnit.Pixel)
 
             Dim p_Font = New Font("Geneva", 14, FontStyle.Bold)
             Dim p_Brush = New SolidBrush(Color.Orange)
             Dim p_Point = New Point(124, 2)
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawString(Str(m_Score), p_Font, p_Brush, p_Point)
+            p_Graphics.DrawString(Str(m_Score), p_Font, p_Brush, p_Point)
 
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicText_HiScore_1_10.Image, New Rectangle(New Point(360, 4), New Size(124, 20)), New Rectangle(New Point(0, 20), New Size(124, 20)), GraphicsUnit.Pixel)
+            p_Graphics.DrawImage(PicText_HiScore_1_10.Image, New Rectangle(New Point(360, 4), New Size(124, 20)), New Rectangle(New Point(0, 20), New Size(124, 20)), GraphicsUnit.Pixel)
 
             Dim p_Brush_HiScore = New SolidBrush(Color.Orange)
             Dim p_Point_HiScore = New Point(500, 2)
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawString(Str(m_HiScore), p_Font, p_Brush_HiScore, p_Point_HiScore)
+            p_Graphics.DrawString(Str(m_HiScore), p_Font, p_Brush_HiScore, p_Point_HiScore)
+            p_Brush_HiScore.Dispose()
+            p_Brush.Dispose()
+            p_Font.Dispose()
+            p_Graphics.Dispose()
         End If
 
         If m_Jiki_No = 3 Then
 
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicText_Score_1_10.Image, New Rectangle(New Point(6, 4), New Size(100, 20)), New Rectangle(New Point(0, 40), New Size(100, 20)), GraphicsUnit.Pixel)
+            Dim p_Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+            p_Graphics.DrawImage(PicText_Score_1_10.Image, New Rectangle(New Point(6, 4), New Size(100, 20)), New Rectangle(New Point(0, 40), New Size(100, 20)), GraphicsUnit.Pixel)
 
             Dim p_Font = New Font("Geneva", 14, FontStyle.Bold)
             Dim p_Brush = New SolidBrush(Color.Cyan)
             Dim p_Point = New Point(124, 2)
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawString(Str(m_Score), p_Font, p_Brush, p_Point)
+            p_Graphics.DrawString(Str(m_Score), p_Font, p_Brush, p_Point)
 
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicText_HiScore_1_10.Image, New Rectangle(New Point(360, 4), New Size(124, 20)), New Rectangle(New Point(0, 40), New Size(124, 20)), GraphicsUnit.Pixel)
+            p_Graphics.DrawImage(PicText_HiScore_1_10.Image, New Rectangle(New Point(360, 4), New Size(124, 20)), New Rectangle(New Point(0, 40), New Size(124, 20)), GraphicsUnit.Pixel)
 
             Dim p_Brush_HiScore = New SolidBrush(Color.Cyan)
             Dim p_Point_HiScore = New Point(500, 2)
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawString(Str(m_HiScore), p_Font, p_Brush_HiScore, p_Point_HiScore)
+            p_Graphics.DrawString(Str(m_HiScore), p_Font, p_Brush_HiScore, p_Point_HiScore)
+            p_Brush_HiScore.Dispose()
+            p_Brush.Dispose()
+            p_Font.Dispose()
+            p_Graphics.Dispose()
         End If
     End Sub
 
@@ -387,8 +435,10 @@ Partial Public Class Form1
         DisplayOp_Cg1_1_1(CanvasWork)
 
         ' Drawing comes first and movement second, so the frame shown reflects last tick's state.
+        Dim p_OldBack = BackgroundImage
         BackgroundImage = CanvasWork
         BackgroundImageLayout = ImageLayout.Stretch
+        If p_OldBack IsNot Nothing Then p_OldBack.Dispose()
         Refresh()
 
         MoveBack0_0_0() 'Y16 arashi

@@ -8,7 +8,11 @@ Public Class StartTests
             game.Tick(800)
             Assert.Equal(1, CInt(game("m_Back_No")))
             Assert.Equal(200, CInt(game("m_GameTime")))
+            Dim frame = game.Form.BackgroundImage
             game.Tick()
+            ' Each tick shows a new frame and releases the one it replaces.
+            Assert.NotSame(frame, game.Form.BackgroundImage)
+            Assert.Throws(Of ArgumentException)(Function() frame.Width)
             game.ShotMeetsEnemy(0, 600)
             game.Tick()
             Dim score = CInt(game("m_Score"))
