@@ -31,6 +31,7 @@ Partial Public Class Form1
         g_white.DrawImage(Img1, New Rectangle(New Point(ch_Back6_0_0_Bou00_Px + 1530, ch_Back6_0_0_Bou00_Py + 360 + ch_Back6_0_0_Bou00_Mc), New Size(250, 110)), New Rectangle(New Point(250, 0), New Size(250, 110)), GraphicsUnit.Pixel)
         g_white.DrawImage(Img1, New Rectangle(New Point(ch_Back6_0_0_Bou00_Px + 1780, ch_Back6_0_0_Bou00_Py + 360 + ch_Back6_0_0_Bou00_Mc), New Size(250, 110)), New Rectangle(New Point(500, 0), New Size(250, 110)), GraphicsUnit.Pixel)
         g_white.DrawImage(Img1, New Rectangle(New Point(ch_Back6_0_0_Bou00_Px + 2030, ch_Back6_0_0_Bou00_Py + 360 + ch_Back6_0_0_Bou00_Mc), New Size(250, 110)), New Rectangle(New Point(750, 0), New Size(250, 110)), GraphicsUnit.Pixel)
+        g_white.Dispose()
 
 
     End Sub
@@ -50,6 +51,7 @@ Partial Public Class Form1
         g_white.DrawImage(Img, New Rectangle(New Point(ch_Back2_0_0_Bou00_Px + 1530, ch_Back2_0_0_Bou00_Py + 330), New Size(250, 60)), New Rectangle(New Point(250, 0), New Size(250, 60)), GraphicsUnit.Pixel)
         g_white.DrawImage(Img, New Rectangle(New Point(ch_Back2_0_0_Bou00_Px + 1780, ch_Back2_0_0_Bou00_Py + 330), New Size(250, 60)), New Rectangle(New Point(500, 0), New Size(250, 60)), GraphicsUnit.Pixel)
         g_white.DrawImage(Img, New Rectangle(New Point(ch_Back2_0_0_Bou00_Px + 2030, ch_Back2_0_0_Bou00_Py + 330), New Size(250, 60)), New Rectangle(New Point(750, 0), New Size(250, 60)), GraphicsUnit.Pixel)
+        g_white.Dispose()
 
     End Sub
 
