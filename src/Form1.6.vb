@@ -489,22 +489,24 @@ Partial Public Class Form1
 
             If Tenmetu = 1 Then
 
-                Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
+                Using g1 As Graphics = Graphics.FromImage(CanvasWork)
 
                 ' The source rectangle picks one 120x60 frame from the blink sheet by its row
                 ' index, Acn.
                 g1.DrawImage(PicJiki01t.Image, New Rectangle(New Point(ch_Jiki1_1_Px, ch_Jiki1_1_Py), New Size(120, 60)), New Rectangle(New Point(0, 60 * ch_Jiki1_1_Acn), New Size(120, 60)), GraphicsUnit.Pixel)
+                End Using
             Else
 
                 If m_Back_No >= 0 And m_Back_No <= 10 Then
 
-                    Dim g2 As Graphics = Graphics.FromImage(CanvasWork)
+                    Using g2 As Graphics = Graphics.FromImage(CanvasWork)
 
                     ' The flame is drawn to the left of the ship and overlaps it by 13 px. At
                     ' BkfCnt 10 it is 80 px wide and starts at Px-67. It is drawn first so the
                     ' ship covers the overlap.
                     g2.DrawImage(PicJiki01_Bkf01.Image, ch_Jiki1_1_Px - 8 * ch_Jiki1_1_BkfCnt1_1 + 13, ch_Jiki1_1_Py + 16, 8 * ch_Jiki1_1_BkfCnt1_1, 38)
-                    Graphics.FromImage(CanvasWork).DrawImage(PicJiki01.Image, ch_Jiki1_1_Px, ch_Jiki1_1_Py, 120, 60)
+                    g2.DrawImage(PicJiki01.Image, ch_Jiki1_1_Px, ch_Jiki1_1_Py, 120, 60)
+                    End Using
                 End If
             End If
 
@@ -514,17 +516,19 @@ Partial Public Class Form1
 
             If Tenmetu = 1 Then
 
-                Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
+                Using g1 As Graphics = Graphics.FromImage(CanvasWork)
 
                 g1.DrawImage(PicJiki02t.Image, New Rectangle(New Point(ch_Jiki1_1_Px, ch_Jiki1_1_Py), New Size(120, 60)), New Rectangle(New Point(0, 60 * ch_Jiki1_1_Acn), New Size(120, 60)), GraphicsUnit.Pixel)
+                End Using
             Else
 
                 If m_Back_No >= 0 And m_Back_No <= 10 Then
 
-                    Dim g2 As Graphics = Graphics.FromImage(CanvasWork)
+                    Using g2 As Graphics = Graphics.FromImage(CanvasWork)
 
                     g2.DrawImage(PicJiki02_Bkf01.Image, ch_Jiki1_1_Px - 8 * ch_Jiki1_1_BkfCnt1_1 + 13, ch_Jiki1_1_Py + 6, 8 * ch_Jiki1_1_BkfCnt1_1, 40)
-                    Graphics.FromImage(CanvasWork).DrawImage(PicJiki02.Image, ch_Jiki1_1_Px, ch_Jiki1_1_Py, 120, 60)
+                    g2.DrawImage(PicJiki02.Image, ch_Jiki1_1_Px, ch_Jiki1_1_Py, 120, 60)
+                    End Using
                 End If
             End If
 
@@ -534,17 +538,19 @@ Partial Public Class Form1
 
             If Tenmetu = 1 Then
 
-                Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
+                Using g1 As Graphics = Graphics.FromImage(CanvasWork)
 
                 g1.DrawImage(PicJiki03t.Image, New Rectangle(New Point(ch_Jiki1_1_Px, ch_Jiki1_1_Py), New Size(120, 60)), New Rectangle(New Point(0, 60 * ch_Jiki1_1_Acn), New Size(120, 60)), GraphicsUnit.Pixel)
+                End Using
             Else
 
                 If m_Back_No >= 0 And m_Back_No <= 10 Then
 
-                    Dim g2 As Graphics = Graphics.FromImage(CanvasWork)
+                    Using g2 As Graphics = Graphics.FromImage(CanvasWork)
 
                     g2.DrawImage(PicJiki03_Bkf01.Image, ch_Jiki1_1_Px - 8 * ch_Jiki1_1_BkfCnt1_1 + 13, ch_Jiki1_1_Py + 6, 8 * ch_Jiki1_1_BkfCnt1_1, 50)
-                    Graphics.FromImage(CanvasWork).DrawImage(PicJiki03.Image, ch_Jiki1_1_Px, ch_Jiki1_1_Py, 120, 60)
+                    g2.DrawImage(PicJiki03.Image, ch_Jiki1_1_Px, ch_Jiki1_1_Py, 120, 60)
+                    End Using
                 End If
             End If
 
