@@ -149,6 +149,7 @@ Partial Public Class Form1
     End Sub
 
     Public Sub DisplayJiki1_1_Bakuhatuen1_1_0(ByVal CanvasWork As Bitmap)
+        Using g As Graphics = Graphics.FromImage(CanvasWork)
         For i As Integer = 0 To ch_Jiki1_1_Bakuhatuen1_1_0_MAX
             If ch_Jiki1_1_Bakuhatuen1_1_0_active(i) = 1 Then
                 If ch_Jiki1_1_Bakuhatuen1_1_0_bonbon(i) = 0 Then
@@ -157,33 +158,34 @@ Partial Public Class Form1
                         ' source cell down and offsets by half the size so it centres on the
                         ' particle, for example 40 pixels at x - 20 for indices 16 to 31.
                         If i >= 0 And i <= 15 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 10), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 10), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                         End If
                         If i >= 16 And i <= 31 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 20), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 20), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                         End If
                         If i >= 32 And i <= 47 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 30), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 30), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                         End If
                         If i >= 48 And i <= ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 40), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 40), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                         End If
                         If i >= 65 And i <= ch_Teki1_1_V4_Val0_0_0_MAX Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 10), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 10), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                         End If
                         If i >= 80 And i <= 96 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 20), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 20), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                         End If
                         If i >= 98 And i <= 109 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 30), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 30), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                         End If
                         If i >= 110 And i <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 40), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 40), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                         End If
                     End If
                 End If
             End If
         Next
+        End Using
     End Sub
 
     ''' <summary>
@@ -251,6 +253,7 @@ Partial Public Class Form1
     Public Sub DisplayJiki1_1_Shot1_1_1_Stb1_1_1(ByVal CanvasWork As Bitmap)
         ' Debris is drawn only while the enemy explosion switch is 1. It still moves when off.
         If m_Teki_Bakuen_On = 1 Then
+            Using g As Graphics = Graphics.FromImage(CanvasWork)
             For iTeki As Integer = 0 To ch_Teki1_1_MAX
                 For iShot As Integer = 0 To ch_Jiki1_1_Shot1_1_MAX
                     For iHa As Integer = 0 To 7
@@ -258,11 +261,12 @@ Partial Public Class Form1
                             ' Fragment n draws source cell x = 8n at 16 - 2n pixels, offset by n -
                             ' 8 so it stays centred. Fragment 0 is 16 pixels at -8, and fragment 7
                             ' is 2 pixels at -1.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicHahenen_0_7.Image, New Rectangle(New Point(ch_Jiki1_1_Stb1_1_Shot1_1_Px(iTeki, iShot, iHa) - 8 + iHa, ch_Jiki1_1_Stb1_1_Shot1_1_Py(iTeki, iShot, iHa) - 8 + iHa), New Size(16 - 2 * iHa, 16 - 2 * iHa)), New Rectangle(New Point(8 * iHa, 0), New Size(8, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicHahenen_0_7.Image, New Rectangle(New Point(ch_Jiki1_1_Stb1_1_Shot1_1_Px(iTeki, iShot, iHa) - 8 + iHa, ch_Jiki1_1_Stb1_1_Shot1_1_Py(iTeki, iShot, iHa) - 8 + iHa), New Size(16 - 2 * iHa, 16 - 2 * iHa)), New Rectangle(New Point(8 * iHa, 0), New Size(8, 8)), GraphicsUnit.Pixel)
                         End If
                     Next
                 Next
             Next
+            End Using
         End If
     End Sub
 
