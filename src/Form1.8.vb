@@ -216,6 +216,8 @@ Partial Public Class Form1
                                 End If
                                 i6 += 1
                             Loop While i6 <= ch_Teki1_1_MAX
+                            g.Dispose()
+                            M.Dispose()
                         End If
                     End If
 
@@ -276,6 +278,8 @@ Partial Public Class Form1
                                 End If
                                 i6 += 1
                             Loop While i6 <= ch_Teki1_1_MAX
+                            g.Dispose()
+                            M.Dispose()
                         End If
                     End If
 
@@ -336,6 +340,8 @@ Partial Public Class Form1
                                 End If
                                 i6 += 1
                             Loop While i6 <= ch_Teki1_1_MAX
+                            g.Dispose()
+                            M.Dispose()
                         End If
                     End If
 
@@ -350,7 +356,9 @@ Partial Public Class Form1
         ' Grow phase, counts 1 to 10. The blade widens from its anchor at (Px+120, Py+30), keeping
         ' that point at its vertical centre. Count 1 draws 0x0, and count 10 draws 378x90.
         If ch_Jiki1_1_BonBon_Cnt >= 1 And ch_Jiki1_1_BonBon_Cnt <= 10 Then
-            Graphics.FromImage(CanvasWork).DrawImage(Img, New Rectangle(New Point(ch_Jiki1_1_Px + 120, ch_Jiki1_1_Py + 30 - 5 * (ch_Jiki1_1_BonBon_Cnt - 1)), New Size(42 * (ch_Jiki1_1_BonBon_Cnt - 1), 10 * (ch_Jiki1_1_BonBon_Cnt - 1))), New Rectangle(New Point(0, 0), New Size(420, 100)), GraphicsUnit.Pixel)
+            Using g2 As Graphics = Graphics.FromImage(CanvasWork)
+                g2.DrawImage(Img, New Rectangle(New Point(ch_Jiki1_1_Px + 120, ch_Jiki1_1_Py + 30 - 5 * (ch_Jiki1_1_BonBon_Cnt - 1)), New Size(42 * (ch_Jiki1_1_BonBon_Cnt - 1), 10 * (ch_Jiki1_1_BonBon_Cnt - 1))), New Rectangle(New Point(0, 0), New Size(420, 100)), GraphicsUnit.Pixel)
+            End Using
         End If
 
         If ch_Jiki1_1_BonBon_Cnt >= 11 And ch_Jiki1_1_BonBon_Cnt <= 31 Then
@@ -367,13 +375,17 @@ Partial Public Class Form1
             ' The full 420x100 blade has its left-middle on the pivot, so it sweeps around the
             ' anchor as the angle grows.
             g.DrawImage(Img, New Rectangle(New Point(ch_Jiki1_1_Px + 120, ch_Jiki1_1_Py + 30 - 50), New Size(420, 100)), New Rectangle(New Point(0, 0), New Size(420, 100)), GraphicsUnit.Pixel)
+            g.Dispose()
+            M.Dispose()
 
         End If
 
         ' Count 31 also falls in the rotating band, so on that frame both branches draw. In this
         ' shrink phase, count 36 draws 210x50 with its top at Py+5, and count 41 draws nothing.
         If ch_Jiki1_1_BonBon_Cnt >= 31 And ch_Jiki1_1_BonBon_Cnt <= 41 Then
-            Graphics.FromImage(CanvasWork).DrawImage(Img, New Rectangle(New Point(ch_Jiki1_1_Px + 120, ch_Jiki1_1_Py + 30 - 50 + 5 * (ch_Jiki1_1_BonBon_Cnt - 31)), New Size(420 - 42 * (ch_Jiki1_1_BonBon_Cnt - 31), 100 - 10 * (ch_Jiki1_1_BonBon_Cnt - 31))), New Rectangle(New Point(0, 0), New Size(420, 100)), GraphicsUnit.Pixel)
+            Using g2 As Graphics = Graphics.FromImage(CanvasWork)
+                g2.DrawImage(Img, New Rectangle(New Point(ch_Jiki1_1_Px + 120, ch_Jiki1_1_Py + 30 - 50 + 5 * (ch_Jiki1_1_BonBon_Cnt - 31)), New Size(420 - 42 * (ch_Jiki1_1_BonBon_Cnt - 31), 100 - 10 * (ch_Jiki1_1_BonBon_Cnt - 31))), New Rectangle(New Point(0, 0), New Size(420, 100)), GraphicsUnit.Pixel)
+            End Using
         End If
 
     End Sub
