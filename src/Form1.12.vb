@@ -60,6 +60,8 @@ Partial Public Class Form1
                             g_Qk01ZakRt1_1.DrawImage(PicZak1y.Image,
                                                      ch_Teki1_1_Px(i3) - 5, ch_Teki1_1_Py(i3) - 5,
                                                      40, 40)
+                            g_Qk01ZakRt1_1.Dispose()
+                            m_Qk01ZakRt1_1.Dispose()
                         End If
 
                         ' The sprite grows by 10 px per stage step, here to 50, and the offset
@@ -487,6 +489,8 @@ Partial Public Class Form1
                             g_Qk01ZakRt1_1.DrawImage(PicZak1y.Image,
                                                      ch_Teki1_1_Px(i3) - 5, ch_Teki1_1_Py(i3) - 5,
                                                      40, 40)
+                            g_Qk01ZakRt1_1.Dispose()
+                            m_Qk01ZakRt1_1.Dispose()
 
                         End If
                     End If
@@ -511,6 +515,8 @@ Partial Public Class Form1
                             g_Qk01ZakRt1_1.DrawImage(PicZak1y.Image,
                                                      ch_Teki1_1_Px(i3) - 5, ch_Teki1_1_Py(i3) - 5,
                                                      40, 40)
+                            g_Qk01ZakRt1_1.Dispose()
+                            m_Qk01ZakRt1_1.Dispose()
 
                         End If
                     End If
@@ -555,6 +561,8 @@ Partial Public Class Form1
                             g_St1_Rb_y0_Rtk2_1.DrawImage(PicSt1_Rb_y0_1.Image,
                                                     ch_Teki1_1_Px(i3) - 226 + 370, ch_Teki1_1_Py(i3) - 117 + 106,
                                                     320, 146)
+                            g_St1_Rb_y0_Rtk2_1.Dispose()
+                            m_St1_Rb_y0_Rtk2_1.Dispose()
 
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Rb_y0_0_Bkf00.Image,
                                                      ch_Teki1_1_Px(i3) - 226 + 274, ch_Teki1_1_Py(i3) - 117 + ch_Teki1_1_MAX,
@@ -584,6 +592,8 @@ Partial Public Class Form1
                             g_St1_Rb_y0_Rtk2_2.DrawImage(PicSt1_Rb_y0_1.Image,
                                                     ch_Teki1_1_Px(i3) - 226 + 370, ch_Teki1_1_Py(i3) - 117 + 106,
                                                     320, 146)
+                            g_St1_Rb_y0_Rtk2_2.Dispose()
+                            m_St1_Rb_y0_Rtk2_2.Dispose()
 
 
                             Dim g_St1_Rb_y0_Rtk2_4 As Graphics
@@ -613,6 +623,8 @@ Partial Public Class Form1
                             g_St1_Rb_y0_Rtk2_4.DrawImage(PicSt1_Rb_y0_2.Image,
                                                     ch_Teki1_1_Px(i3) - 226 - 350, ch_Teki1_1_Py(i3) - 117 + 30,
                                                     480, 80)
+                            g_St1_Rb_y0_Rtk2_4.Dispose()
+                            m_St1_Rb_y0_Rtk2_4.Dispose()
                             '//////////////////////////////////////////////////////////////////////////////////////////////////////////////////
 
                         End If
@@ -653,6 +665,8 @@ Partial Public Class Form1
                             g_St1_Fbs0_Rtk2_3.DrawImage(PicSt1_Fbs0_3.Image,
                                                      ch_Teki1_1_Px(i3) - 25 - 48 - 57 - 28 + 14, ch_Teki1_1_Py(i3) - 20 - 19 - 17 + 38 + 38,
                                                      80, 40)
+                            g_St1_Fbs0_Rtk2_3.Dispose()
+                            m_St1_Fbs0_Rtk2_3.Dispose()
                             ' A fresh Graphics has no transform, so this mount stays still while
                             ' the arm drawn just before it turns.
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_1.Image,
@@ -680,6 +694,8 @@ Partial Public Class Form1
                             g_St1_Fbs0_Rtk2_1.DrawImage(PicSt1_Fbs0_3.Image,
                                                      ch_Teki1_1_Px(i3) - 25 - 48 - 57 - 28, ch_Teki1_1_Py(i3) - 20 - 19 - 17 + 38,
                                                      80, 40)
+                            g_St1_Fbs0_Rtk2_1.Dispose()
+                            m_St1_Fbs0_Rtk2_1.Dispose()
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_1.Image,
                                                      ch_Teki1_1_Px(i3) - 25 - 48 - 57, ch_Teki1_1_Py(i3) - 20 - 19 - 17,
                                                      100, 60)
@@ -713,6 +729,8 @@ Partial Public Class Form1
                             g_St1_Fbs0_Rtk2_8.DrawImage(PicSt1_Fbs0_8.Image,
                                                      ch_Teki1_1_Px(i3) - 25 + 18 - 55, ch_Teki1_1_Py(i3) - 20 + 25 + 55,
                                                      140, 28)
+                            g_St1_Fbs0_Rtk2_8.Dispose()
+                            m_St1_Fbs0_Rtk2_8.Dispose()
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_7.Image,
                                                      ch_Teki1_1_Px(i3) - 25 + 18, ch_Teki1_1_Py(i3) - 20 + 25,
                                                      120, 90)
@@ -737,6 +755,8 @@ Partial Public Class Form1
                             g_St1_Fbs0_Rtk2_9.DrawImage(PicSt1_Fbs0_9.Image,
                                                      ch_Teki1_1_Px(i3) - 25 + 18 + 90, ch_Teki1_1_Py(i3) - 20 + 25 - 13,
                                                      140, 140)
+                            g_St1_Fbs0_Rtk2_9.Dispose()
+                            m_St1_Fbs0_Rtk2_9.Dispose()
 
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_10.Image,
                                                     ch_Teki1_1_Px(i3) - 25 + 43, ch_Teki1_1_Py(i3) - 20 - 27,
@@ -768,6 +788,8 @@ Partial Public Class Form1
                             g_St1_Fbs0_Rtk2_25.DrawImage(PicSt1_Fbs0_13_BKf00.Image,
                                                      ch_Teki1_1_Px(i3) - 25 + 43 + 1 + 49 + 131 - 3 * ch_Teki1_1_Rtk1_4(i3) + 83, ch_Teki1_1_Py(i3) - 20 - 27 - 35 - 42 - 44 - 2 * ch_Teki1_1_Rtk1_4(i3) + 110 - 10,
                                                      170 - 17 * ch_Teki1_1_BkfCnt1_1(i3), 28)
+                            g_St1_Fbs0_Rtk2_25.Dispose()
+                            m_St1_Fbs0_Rtk2_25.Dispose()
 
                             Dim g_St1_Fbs0_Rtk2_26 As Graphics
                             Dim m_St1_Fbs0_Rtk2_26 As New Drawing2D.Matrix
@@ -785,6 +807,8 @@ Partial Public Class Form1
                             g_St1_Fbs0_Rtk2_26.DrawImage(PicSt1_Fbs0_13_BKf00.Image,
                                                      ch_Teki1_1_Px(i3) - 25 + 43 + 1 + 49 + 131 - 3 * ch_Teki1_1_Rtk1_4(i3) + 83, ch_Teki1_1_Py(i3) - 20 - 27 - 35 - 42 - 44 - 2 * ch_Teki1_1_Rtk1_4(i3) + 48 + 5,
                                                      170 - 17 * ch_Teki1_1_BkfCnt1_1(i3), 28)
+                            g_St1_Fbs0_Rtk2_26.Dispose()
+                            m_St1_Fbs0_Rtk2_26.Dispose()
 
                             Dim g_St1_Fbs0_Rtk2_27 As Graphics
                             Dim m_St1_Fbs0_Rtk2_27 As New Drawing2D.Matrix
@@ -803,6 +827,8 @@ Partial Public Class Form1
                             g_St1_Fbs0_Rtk2_27.DrawImage(PicSt1_Fbs0_14.Image,
                                                      ch_Teki1_1_Px(i3) - 25 + 43 + 1 + 49 + 131 - 3 * ch_Teki1_1_Rtk1_4(i3) + 60, ch_Teki1_1_Py(i3) - 20 - 27 - 35 - 42 - 44 - 2 * ch_Teki1_1_Rtk1_4(i3) + 78 + 51,
                                                      240, 30)
+                            g_St1_Fbs0_Rtk2_27.Dispose()
+                            m_St1_Fbs0_Rtk2_27.Dispose()
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_14.Image,
                                                      ch_Teki1_1_Px(i3) - 25 + 43 + 1 + 49 + 131 - 3 * ch_Teki1_1_Rtk1_4(i3) + 60, ch_Teki1_1_Py(i3) - 20 - 27 - 35 - 42 - 44 - 2 * ch_Teki1_1_Rtk1_4(i3) + 78,
                                                      240, 30)
@@ -823,6 +849,8 @@ Partial Public Class Form1
                             g_St1_Fbs0_Rtk2_22.DrawImage(PicSt1_Fbs0_14.Image,
                                                      ch_Teki1_1_Px(i3) - 25 + 43 + 1 + 49 + 131 - 3 * ch_Teki1_1_Rtk1_4(i3) + 60, ch_Teki1_1_Py(i3) - 20 - 27 - 35 - 42 - 44 - 2 * ch_Teki1_1_Rtk1_4(i3) + 78 - 42,
                                                      240, 30)
+                            g_St1_Fbs0_Rtk2_22.Dispose()
+                            m_St1_Fbs0_Rtk2_22.Dispose()
 
 
                             ' The main part is drawn last so it covers the roots of the flames and

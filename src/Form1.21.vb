@@ -207,6 +207,8 @@ Partial Public Class Form1
                                 DisplayGmen.DrawImage(PicZak1y_Val1_1_Stf1_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_V3_Val0_0_0_x(X0, X1) - 17 + 12), CInt(ch_Teki1_1_V3_Val0_0_0_y(X0, X1) - 12)), New System.Drawing.Size(24, 24)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(24, 24)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_V3_Val0_0_0_stf(X0, X1) = 0
                             End If
+                            DisplayGmen.Dispose()
+                            canvasMat.Dispose()
 
                         End If
 
@@ -248,6 +250,8 @@ Partial Public Class Form1
                                 DisplayGmen.DrawImage(PicZak1y_Val1_1_Stf1_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_V3_Val0_0_0_x(X0, X1) - 17 + 12), CInt(ch_Teki1_1_V3_Val0_0_0_y(X0, X1) - 12)), New System.Drawing.Size(24, 24)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(24, 24)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_V3_Val0_0_0_stf(X0, X1) = 0
                             End If
+                            DisplayGmen.Dispose()
+                            canvasMat.Dispose()
 
                         End If
 
@@ -282,6 +286,8 @@ Partial Public Class Form1
                                 DisplayGmen.DrawImage(PicZak1y_Val1_1_Stf1_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_V3_Val0_0_0_x(X0, X1) - 17 + 12), CInt(ch_Teki1_1_V3_Val0_0_0_y(X0, X1) - 12)), New System.Drawing.Size(24, 24)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(24, 24)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_V3_Val0_0_0_stf(X0, X1) = 0
                             End If
+                            DisplayGmen.Dispose()
+                            canvasMat.Dispose()
 
                         End If
 
@@ -317,6 +323,8 @@ Partial Public Class Form1
                                 DisplayGmen.DrawImage(PicZak1y_Val1_1_Stf1_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_V3_Val0_0_0_x(X0, X1) - 17 + 12), CInt(ch_Teki1_1_V3_Val0_0_0_y(X0, X1) - 12)), New System.Drawing.Size(24, 24)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(24, 24)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_V3_Val0_0_0_stf(X0, X1) = 0
                             End If
+                            DisplayGmen.Dispose()
+                            canvasMat.Dispose()
 
                         End If
 
@@ -350,6 +358,8 @@ Partial Public Class Form1
                                 DisplayGmen.DrawImage(PicZak1y_Val1_1_Stf1_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_V3_Val0_0_0_x(X0, X1) - 17 + 12), CInt(ch_Teki1_1_V3_Val0_0_0_y(X0, X1) - 12)), New System.Drawing.Size(24, 24)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(24, 24)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_V3_Val0_0_0_stf(X0, X1) = 0
                             End If
+                            DisplayGmen.Dispose()
+                            canvasMat.Dispose()
 
                         End If
 

@@ -389,6 +389,7 @@ Partial Public Class Form1
         g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px + 640 + 320, ch_Back0_0_0_Py + 360), New Size(320, 180)), New Rectangle(960, 360, 320, 180), GraphicsUnit.Pixel)
 
         g.DrawImage(Img, New Rectangle(New Point(ch_Back0_0_0_Px + 640 + 320, ch_Back0_0_0_Py + 540), New Size(320, 180)), New Rectangle(960, 540, 320, 180), GraphicsUnit.Pixel)
+        g.Dispose()
 
     End Sub
 
@@ -416,6 +417,7 @@ Partial Public Class Form1
         g.DrawImage(Img, New Rectangle(New Point(ch_Back2_0_0_Bou00_Px + 1780, ch_Back2_0_0_Bou00_Py + B720 - 63), New Size(250, 126)), New Rectangle(500, 0, 250, 126), GraphicsUnit.Pixel)
 
         g.DrawImage(Img, New Rectangle(New Point(ch_Back2_0_0_Bou00_Px + 2030, ch_Back2_0_0_Bou00_Py + B720 - 63), New Size(250, 126)), New Rectangle(750, 0, 250, 126), GraphicsUnit.Pixel)
+        g.Dispose()
 
     End Sub
 

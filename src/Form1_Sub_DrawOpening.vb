@@ -148,6 +148,8 @@ Partial Public Class Form1
                                   CInt(11.1 * (m_GameTime - (1 + Suu200))),
                                   CInt(5.5 * (m_GameTime - (1 + Suu200)))
                                   )
+            gr.Dispose()
+            mx.Dispose()
         End If
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
             Graphics.FromImage(CanvasWork).
@@ -165,6 +167,8 @@ Partial Public Class Form1
                                   CInt(400 - 11.1 * (m_GameTime - (164 + Suu200))),
                                   CInt(200 - 5.5 * (m_GameTime - (164 + Suu200)))
                                   )
+            gr.Dispose()
+            mx.Dispose()
         End If
     End Sub
     ''' <summary>
@@ -191,6 +195,8 @@ Partial Public Class Form1
                                   CInt(11.1 * (m_GameTime - (1 + Suu200))),
                                   CInt(5.5 * (m_GameTime - (1 + Suu200)))
                                   )
+            gr.Dispose()
+            mx.Dispose()
         End If
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
             Graphics.FromImage(CanvasWork).
@@ -210,6 +216,8 @@ Partial Public Class Form1
                                   CInt(400 - 11.1 * (m_GameTime - (164 + Suu200))),
                                   CInt(200 - 5.5 * (m_GameTime - (164 + Suu200)))
                                   )
+            gr.Dispose()
+            mx.Dispose()
         End If
     End Sub
 #End Region
@@ -243,6 +251,8 @@ Partial Public Class Form1
                          CInt(35.4 * (m_GameTime + 1600)),
                          20 * (m_GameTime + 1600)
                          )
+            gr.Dispose()
+            mx.Dispose()
         End If
         If m_GameTime >= -1563 And m_GameTime <= -1364 Then
             Graphics.FromImage(CanvasWork).
@@ -264,6 +274,8 @@ Partial Public Class Form1
                          CInt(35.4 * (m_GameTime + 1400)),
                          20 * (m_GameTime + 1400)
                          )
+            gr.Dispose()
+            mx.Dispose()
         End If
         If m_GameTime >= -1363 And m_GameTime <= -1200 Then
             Graphics.FromImage(CanvasWork).
@@ -284,6 +296,8 @@ Partial Public Class Form1
                          CInt(18.32 * (m_GameTime + 1500)),
                          CInt(7.6 * (m_GameTime + 1500))
                          )
+            gr.Dispose()
+            mx.Dispose()
         End If
 
         If m_GameTime >= -1463 And m_GameTime <= -1421 Then
@@ -344,6 +358,8 @@ Partial Public Class Form1
                          CInt(18.32 * (m_GameTime + 1500)),
                          CInt(8.32 * (m_GameTime + 1500))
                          )
+            gr.Dispose()
+            mx.Dispose()
         End If
 
 
