@@ -59,6 +59,18 @@ Partial Public Class Form1
 			Dim myBrush_07 As New SolidBrush(Color.Yellow)
 			Dim myPoint_07 As New Point(330, 90 + Cnt_x2)
 			Graphics.FromImage(CanvasWork).DrawString("PROCESS", myFont_07, myBrush_07, myPoint_07)
+			myPen.Dispose()
+			myPen02.Dispose()
+			myFont_04.Dispose()
+			myBrush_04.Dispose()
+			myPen_LifeBar.Dispose()
+			myPen_LifeBar_Jiki.Dispose()
+			myFont_06.Dispose()
+			myBrush_06.Dispose()
+			myPen_LongBar.Dispose()
+			myPen_LongBar_Run.Dispose()
+			myFont_07.Dispose()
+			myBrush_07.Dispose()
 
 		End If
 
@@ -100,6 +112,18 @@ Partial Public Class Form1
 			Dim myBrush_07 As New SolidBrush(Color.OrangeRed)
 			Dim myPoint_07 As New Point(330, 90 + Cnt_x2)
 			Graphics.FromImage(CanvasWork).DrawString("PROCESS", myFont_07, myBrush_07, myPoint_07)
+			myPen02.Dispose()
+			myPen02_02.Dispose()
+			myFont_04.Dispose()
+			myBrush_04.Dispose()
+			myPen_LifeBar.Dispose()
+			myPen_LifeBar_Jiki.Dispose()
+			myFont_06.Dispose()
+			myBrush_06.Dispose()
+			myPen_LongBar.Dispose()
+			myPen_LongBar_Run.Dispose()
+			myFont_07.Dispose()
+			myBrush_07.Dispose()
 
 		End If
 
@@ -140,6 +164,18 @@ Partial Public Class Form1
 			Dim myBrush_07 As New SolidBrush(Color.Cyan)
 			Dim myPoint_07 As New Point(330, 90 + Cnt_x2)
 			Graphics.FromImage(CanvasWork).DrawString("PROCESS", myFont_07, myBrush_07, myPoint_07)
+			myPen03.Dispose()
+			myPen03_03.Dispose()
+			myFont_04.Dispose()
+			myBrush_04.Dispose()
+			myPen_LifeBar.Dispose()
+			myPen_LifeBar_Jiki.Dispose()
+			myFont_06.Dispose()
+			myBrush_06.Dispose()
+			myPen_LongBar.Dispose()
+			myPen_LongBar_Run.Dispose()
+			myFont_07.Dispose()
+			myBrush_07.Dispose()
 
 		End If
 
@@ -198,6 +234,18 @@ Partial Public Class Form1
 			End If
 
 		Next A01
+		myFont_01.Dispose()
+		myBrush_01.Dispose()
+		myPen01.Dispose()
+		myPen02_00.Dispose()
+		myFont_03.Dispose()
+		myBrush_03.Dispose()
+		myPen03_00.Dispose()
+		myPen04.Dispose()
+		myFont_04_00.Dispose()
+		myBrush_04_00.Dispose()
+		myPen_Teki_LifeBar.Dispose()
+		myPen_Teki_LifeBar_Bakuhatu.Dispose()
 
 	End Sub
 
@@ -215,6 +263,8 @@ Partial Public Class Form1
 			Dim myBrush_01 As New SolidBrush(Color.Yellow)
 			Dim myPoint_01 As New Point(52, 26)
 			Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ▶ * " & Str(m_Jiki_Suu), myFont_01, myBrush_01, myPoint_01)
+			myFont_01.Dispose()
+			myBrush_01.Dispose()
 
 		End If
 
@@ -224,6 +274,8 @@ Partial Public Class Form1
 			Dim myBrush_01 As New SolidBrush(Color.OrangeRed)
 			Dim myPoint_01 As New Point(52, 26)
 			Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ▶ * " & Str(m_Jiki_Suu), myFont_01, myBrush_01, myPoint_01)
+			myFont_01.Dispose()
+			myBrush_01.Dispose()
 
 		End If
 
@@ -233,6 +285,8 @@ Partial Public Class Form1
 			Dim myBrush_01 As New SolidBrush(Color.Cyan)
 			Dim myPoint_01 As New Point(52, 26)
 			Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ▶ * " & Str(m_Jiki_Suu), myFont_01, myBrush_01, myPoint_01)
+			myFont_01.Dispose()
+			myBrush_01.Dispose()
 
 		End If
 

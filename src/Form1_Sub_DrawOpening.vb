@@ -64,6 +64,8 @@ Partial Public Class Form1
                 Dim p As New Point(530 + r.Next(10) - r.Next(10),
                                    300 + r.Next(10) - r.Next(10))
                 Graphics.FromImage(CanvasWork).DrawString("GAME OVER", f, sb, p)
+                f.Dispose()
+                sb.Dispose()
             End If
             ' Values of m_Jiki_No other than 1 to 3 draw no image.
             If m_Jiki_No = 1 Then DisplayGameOverCG_Ptn1_1_1(CanvasWork, PicTx1_GameOver00.Image)
