@@ -136,7 +136,7 @@ Partial Public Class Form1
                         ' The hit box is the bullet's point inside the 40 by 20 area from (Px+30,
                         ' Py+20) to (Px+70, Py+40). A hit only sets ch_Jiki1_1_BonBon; the bullet
                         ' stays active and keeps moving.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If (ch_Teki1_1_V1_Val0_0_0_x(ie0, ie1)) >= ch_Jiki1_1_Px + 30 And (ch_Teki1_1_V1_Val0_0_0_x(ie0, ie1)) <= ch_Jiki1_1_Px + 70 Then
                                 If (ch_Teki1_1_V1_Val0_0_0_y(ie0, ie1)) >= ch_Jiki1_1_Py + 20 And (ch_Teki1_1_V1_Val0_0_0_y(ie0, ie1)) <= ch_Jiki1_1_Py + 40 Then
                                     ch_Jiki1_1_BonBon = 1
@@ -418,7 +418,7 @@ Partial Public Class Form1
                     End If
 
                     If ch_Teki1_1_V1_Val1_0_0_x(ie0, ie1) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If (ch_Teki1_1_V1_Val1_0_0_x(ie0, ie1)) >= ch_Jiki1_1_Px + 30 And (ch_Teki1_1_V1_Val1_0_0_x(ie0, ie1)) <= ch_Jiki1_1_Px + 70 Then
                                 If (ch_Teki1_1_V1_Val1_0_0_y(ie0, ie1)) >= ch_Jiki1_1_Py + 20 And (ch_Teki1_1_V1_Val1_0_0_y(ie0, ie1)) <= ch_Jiki1_1_Py + 40 Then
                                     ch_Jiki1_1_BonBon = 1

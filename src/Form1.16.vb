@@ -191,9 +191,8 @@ Partial Public Class Form1
                     ' The hit test still runs for an item deactivated just above, because its
                     ' parked x of 3830 is above 0.
                     If ch_Teki1_1_V1_Val3_0_0_x(ie0, ie1) > 0 Then
-                        ' The test runs when the player is active or not yet hit. Only a player
-                        ' that is both inactive and already hit is skipped.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        ' The test runs only while the player is active and not yet hit.
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 40 × 20 and offset from the player's position: x runs
                             ' from Px+30 to Px+70 and y from Py+20 to Py+40. A hit only sets
                             ' ch_Jiki1_1_BonBon and leaves the item active, so it can set the flag

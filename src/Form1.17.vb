@@ -208,7 +208,7 @@ Partial Public Class Form1
                         ' tested at its parked position. A hit needs the enemy centre within Px +
                         ' 30 to Px + 70 and Py + 20 to Py + 40, a 40×20 area. The enemy stays
                         ' active after a hit.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_V1_Val4_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 30 And ch_Teki1_1_V1_Val4_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 70 Then
                                 If ch_Teki1_1_V1_Val4_0_0_y(ie0, ie1) >= ch_Jiki1_1_Py + 20 And ch_Teki1_1_V1_Val4_0_0_y(ie0, ie1) <= ch_Jiki1_1_Py + 40 Then
                                     ch_Jiki1_1_BonBon = 1

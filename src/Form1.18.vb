@@ -250,7 +250,7 @@ Partial Public Class Form1
                     End If
                     'bonbonされる。
                     If ch_Teki1_1_V1_Val5_0_0_x(ie0, ie1) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 40 wide and 20 tall: x from Px + 30 to Px + 70, and y
                             ' from Py + 20 to Py + 40.
                             If ch_Teki1_1_V1_Val5_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 30 And ch_Teki1_1_V1_Val5_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 70 Then

@@ -289,7 +289,7 @@ Partial Public Class Form1
 
                     'dead judge
                     If ch_Teki1_1_V1_Val6_0_0_x(ie0, ie1) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             'JikiBakudan1_0_V1_Val6_0_0
                             If ch_Teki1_1_V1_Val6_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 30 And ch_Teki1_1_V1_Val6_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 70 Then
                                 If ch_Teki1_1_V1_Val6_0_0_y(ie0, ie1) >= ch_Jiki1_1_Py + 20 And ch_Teki1_1_V1_Val6_0_0_y(ie0, ie1) <= ch_Jiki1_1_Py + 40 Then

@@ -136,9 +136,8 @@ Partial Public Class Form1
                     ' parked position.
                     If ch_Teki1_1_V3_Val0_0_0_x(X0, X1) > 0 Then
 
-                        ' This is Or, so the test runs whenever the ship is active, even if it is
-                        ' already marked destroyed.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        ' The test runs only while the ship is active and not yet marked destroyed.
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 
                             ' Hit box is 40 px wide (Px+30 to Px+70) and 20 px tall (Py+20 to
                             ' Py+40), with inclusive edges.
@@ -579,7 +578,7 @@ Partial Public Class Form1
 
                     If ch_Teki1_1_V3_Val1_0_0_x(X0, X1) > 0 Then
 
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 
                             If ch_Teki1_1_V3_Val1_0_0_x(X0, X1) >= ch_Jiki1_1_Px + 30 And ch_Teki1_1_V3_Val1_0_0_x(X0, X1) <= ch_Jiki1_1_Px + 70 Then
 

@@ -286,7 +286,7 @@ Partial Public Class Form1
                     ' The player's hit box runs from Px + 30 to Px + 70 and from Py + 20 to Py +
                     ' 40. A hit only sets BonBon; the shot stays active and keeps moving.
                     If ch_Teki1_1_V4_Val0_0_0_x(i, j) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_V4_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 30 And
                             ch_Teki1_1_V4_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 70 Then
 
@@ -541,7 +541,7 @@ Partial Public Class Form1
                     End If
 
                     If ch_Teki1_1_V5_Val0_0_0_x(i, j) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_V5_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 30 And
                             ch_Teki1_1_V5_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 70 Then
 

@@ -210,8 +210,8 @@ Partial Public Class Form1
                     'ボンボンと当たった際
                     '
                     If ch_Teki1_1_V5_Val1_0_0_x(ie0, ie1) > 0 Then
-                        ' The test runs if the player is active, or if no hit is flagged yet.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        ' The test runs only while the player is active and no hit is flagged yet.
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_V5_Val1_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 30 And ch_Teki1_1_V5_Val1_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 70 Then
                                 If ch_Teki1_1_V5_Val1_0_0_y(ie0, ie1) >= ch_Jiki1_1_Py + 20 And ch_Teki1_1_V5_Val1_0_0_y(ie0, ie1) <= ch_Jiki1_1_Py + 40 Then
                                     ch_Jiki1_1_BonBon = 1

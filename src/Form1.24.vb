@@ -73,8 +73,8 @@ Partial Public Class Form1
                     End If
                     ' ***********************************************************
                     If ch_Teki1_1_V7_Val0_0_0_x(ie0, ie1) > 0 Then
-                        ' Either condition is enough: an active player, or one not yet exploding.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        ' Both are needed: an active player that is not yet exploding.
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is inclusive, from Px+30 to Px+70 across and Py+20 to
                             ' Py+40 down. A hit only sets the flag, so the shot stays active and
                             ' can set it again on later frames.
@@ -359,7 +359,7 @@ Partial Public Class Form1
                     End If
                     ' ***********************************************************
                     If ch_Teki1_1_Dt_V1_Val0_0_0_x(ie0, ie1) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_Dt_V1_Val0_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 30 And ch_Teki1_1_Dt_V1_Val0_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 70 Then
                                 If ch_Teki1_1_Dt_V1_Val0_0_0_y(ie0, ie1) >= ch_Jiki1_1_Py + 20 And ch_Teki1_1_Dt_V1_Val0_0_0_y(ie0, ie1) <= ch_Jiki1_1_Py + 40 Then
                                     ch_Jiki1_1_BonBon = 1

@@ -242,7 +242,7 @@ Partial Public Class Form1
                     ' The hit box is 40 by 20 pixels: the shot centre must lie from Px+30 to Px+70
                     ' and from Py+20 to Py+40. Only shots with x above 0 are tested.
                     If (ch_Teki1_1_Dt_V1_Val1_0_0_x(ie0, ie1) > 0.0) Then
-                        If (ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0) Then
+                        If (ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0) Then
                             If (ch_Teki1_1_Dt_V1_Val1_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 30 And ch_Teki1_1_Dt_V1_Val1_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 70) Then
                                 If (ch_Teki1_1_Dt_V1_Val1_0_0_y(ie0, ie1) >= ch_Jiki1_1_Py + 20 And ch_Teki1_1_Dt_V1_Val1_0_0_y(ie0, ie1) <= ch_Jiki1_1_Py + 40) Then
                                     ' The shot stays active after a hit and keeps flying; in this

@@ -54,7 +54,7 @@ Partial Public Class Form1
                     ' Py+40. A hit only sets ch_Jiki1_1_BonBon to 1; the shot stays active and
                     ' keeps flying.
                     If ch_Teki1_1_Dw_V1_Val0_0_0_x(ie0, ie1) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_Dw_V1_Val0_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 30 And ch_Teki1_1_Dw_V1_Val0_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 70 Then
                                 If ch_Teki1_1_Dw_V1_Val0_0_0_y(ie0, ie1) >= ch_Jiki1_1_Py + 20 And ch_Teki1_1_Dw_V1_Val0_0_0_y(ie0, ie1) <= ch_Jiki1_1_Py + 40 Then
 
@@ -356,7 +356,7 @@ Partial Public Class Form1
                     End If
 
                     If ch_Teki1_1_Ut_V1_Val1_0_0_x(ie0, ie1) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_Ut_V1_Val1_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 30 And ch_Teki1_1_Ut_V1_Val1_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 70 Then
                                 If ch_Teki1_1_Ut_V1_Val1_0_0_y(ie0, ie1) >= ch_Jiki1_1_Py + 20 And ch_Teki1_1_Ut_V1_Val1_0_0_y(ie0, ie1) <= ch_Jiki1_1_Py + 40 Then
 

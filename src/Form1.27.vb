@@ -61,7 +61,7 @@ Partial Public Class Form1
                     ' A hit needs the point inside x Px+30 to Px+70 and y Py+20 to Py+40. A hit
                     ' only sets ch_Jiki1_1_BonBon; the shot stays active.
                     If ch_Teki1_1_Uw_V1_Val0_0_0_x(i, j) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_Uw_V1_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 30 And ch_Teki1_1_Uw_V1_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 70 Then
 
                                 If ch_Teki1_1_Uw_V1_Val0_0_0_y(i, j) >= ch_Jiki1_1_Py + 20 And ch_Teki1_1_Uw_V1_Val0_0_0_y(i, j) <= ch_Jiki1_1_Py + 40 Then
@@ -270,7 +270,7 @@ Partial Public Class Form1
                     End If
 
                     If ch_Teki1_1_Uw_V1_Val1_0_0_x(i, j) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_Uw_V1_Val1_0_0_x(i, j) >= ch_Jiki1_1_Px + 30 And ch_Teki1_1_Uw_V1_Val1_0_0_x(i, j) <= ch_Jiki1_1_Px + 70 Then
 
                                 If ch_Teki1_1_Uw_V1_Val1_0_0_y(i, j) >= ch_Jiki1_1_Py + 20 And ch_Teki1_1_Uw_V1_Val1_0_0_y(i, j) <= ch_Jiki1_1_Py + 40 Then

@@ -144,9 +144,8 @@ Partial Public Class Form1
                     ' tested at x = 3830. Bullets at x <= 0 skip the test.
                     If ch_Teki1_1_Bw_U_V1_Val0_0_0_x(ie0, ie1) > 0 Then
 
-                        ' With Or, the test also runs while the ship is inactive, as long as
-                        ' BonBon is still 0.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        ' The test runs only while the ship is active and BonBon is still 0.
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 40 by 20 pixels, from (Px + 30, Py + 20) to (Px + 70,
                             ' Py + 40), with inclusive edges.
                             If ch_Teki1_1_Bw_U_V1_Val0_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 30 And ch_Teki1_1_Bw_U_V1_Val0_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 70 Then

@@ -90,7 +90,7 @@ Partial Public Class Form1
                         ' The hit box spans 40 pixels across, from ch_Jiki1_1_Px + 30 to + 70, and
                         ' 20 down, from ch_Jiki1_1_Py + 20 to + 40. A hit only sets the explosion
                         ' flag; the shot stays active.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_Bw_U_V1_Val1_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 30 And ch_Teki1_1_Bw_U_V1_Val1_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 70 Then
                                 If ch_Teki1_1_Bw_U_V1_Val1_0_0_y(ie0, ie1) >= ch_Jiki1_1_Py + 20 And ch_Teki1_1_Bw_U_V1_Val1_0_0_y(ie0, ie1) <= ch_Jiki1_1_Py + 40 Then
                                     ch_Jiki1_1_BonBon = 1

@@ -142,7 +142,7 @@ Partial Public Class Form1
                     ' tested at x = 3830.
                     If ch_Teki1_1_Bw_D_V1_Val0_0_0_x(ie0, ie1) > 0 Then
 
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 40 × 20 pixels at offset (30, 20) from the ship's
                             ' position. A hit only sets ch_Jiki1_1_BonBon; the bullet stays active
                             ' and keeps flying.

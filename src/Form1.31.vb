@@ -76,7 +76,7 @@ Partial Public Class Form1
 
                     'Teki Collision With Player
                     If ch_Teki1_1_Bw_D_V1_Val1_0_0_x(i, j) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then 'New!
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then 'New!
                             ' The hit box is the part of the craft from Px+30 to Px+70 and from
                             ' Py+20 to Py+40. Only the shot's single centre point is tested.
                             If ch_Teki1_1_Bw_D_V1_Val1_0_0_x(i, j) >= ch_Jiki1_1_Px + 30 And ch_Teki1_1_Bw_D_V1_Val1_0_0_x(i, j) <= ch_Jiki1_1_Px + 70 Then
@@ -318,7 +318,7 @@ Partial Public Class Form1
 
                     'Teki Collision With Player
                     If ch_Teki1_1_Dw_V5_Val0_0_0_x(i, j) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then 'New!
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then 'New!
                             If ch_Teki1_1_Dw_V5_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 30 And ch_Teki1_1_Dw_V5_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 70 Then
                                 If ch_Teki1_1_Dw_V5_Val0_0_0_y(i, j) >= ch_Jiki1_1_Py + 20 And ch_Teki1_1_Dw_V5_Val0_0_0_y(i, j) <= ch_Jiki1_1_Py + 40 Then
                                     ch_Jiki1_1_BonBon = 1

@@ -222,7 +222,7 @@ Partial Public Class Form1
                     '
                     If (ch_Teki1_1_Uw_V5_Val0_0_0_x(i0, i1) > 0) Then
                         '
-                        If (ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0) Then
+                        If (ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0) Then
 
                             '２P
                             If (ch_Teki1_1_Uw_V5_Val0_0_0_x(i0, i1) >= ch_Jiki1_1_Px + 30 And ch_Teki1_1_Uw_V5_Val0_0_0_x(i0, i1) <= ch_Jiki1_1_Px + 60 + 10) Then

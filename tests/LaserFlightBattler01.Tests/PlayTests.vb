@@ -24,7 +24,14 @@ Public Class PlayTests
             game.Tick(21)
             Assert.Equal(0, CInt(game("m_Jiki_Suu")))
             Assert.Equal(2, CInt(game("ch_Jiki1_1_Active")))
-            game.Tick(182)
+            ' A still enemy shot in the gone ship's hit box starts no second blast.
+            game.Tick(40)
+            game("ch_Teki1_1_V1_Val0_0_0_active")(3, 0) = 1
+            game("ch_Teki1_1_V1_Val0_0_0_x")(3, 0) = CInt(game("ch_Jiki1_1_Px")) + 50
+            game("ch_Teki1_1_V1_Val0_0_0_y")(3, 0) = CInt(game("ch_Jiki1_1_Py")) + 30
+            game.Tick()
+            Assert.Equal(0, CInt(game("ch_Jiki1_1_BonBon")))
+            game.Tick(141)
             Assert.Equal(10, CInt(game("m_Jiki_Suu")))
             game.KeyDown(Keys.O)
             game("ch_Jiki1_1_BonBon") = 1
