@@ -140,7 +140,7 @@ Partial Public Class Form1
                 End If
                 ' The wrap is seamless only because both copies are drawn 1280 apart. A step past
                 ' -1280, such as -1281, still snaps to 0.
-                If ch_Back0_0_0_Px <= -1280 Then 'Then 1280
+                If ch_Back0_0_0_Px <= -B1280 Then 'Then 1280
                     ch_Back0_0_0_Px = 0
                 End If
             End If
@@ -176,7 +176,7 @@ Partial Public Class Form1
                     ch_Back0_0_0_Px += ch_Back0_0_0_Dx
                     ch_Back0_0_0_Py = ch_Back0_0_0_Dy
                 End If
-                If ch_Back0_0_0_Px <= -1280 Then 'Then 1280
+                If ch_Back0_0_0_Px <= -B1280 Then 'Then 1280
                     ch_Back0_0_0_Px = 0
                 End If
             End If
@@ -207,7 +207,7 @@ Partial Public Class Form1
                 ch_Back2_0_0_Bou00_Px += ch_Back2_0_0_Bou00_Dx
                 ch_Back2_0_0_Bou00_Py = ch_Back2_0_0_Bou00_Dy
             End If
-            If ch_Back2_0_0_Bou00_Px <= -1280 Then 'Then 1280
+            If ch_Back2_0_0_Bou00_Px <= -B1280 Then 'Then 1280
                 ch_Back2_0_0_Bou00_Px = 0
             End If
         End If
@@ -234,7 +234,7 @@ Partial Public Class Form1
                 ch_Back3_0_0_Wdu00_Px += ch_Back3_0_0_Wdu00_Dx
                 ch_Back3_0_0_Wdu00_Py = ch_Back3_0_0_Wdu00_Dy
             End If
-            If ch_Back3_0_0_Wdu00_Px <= -1280 Then 'Then 1280
+            If ch_Back3_0_0_Wdu00_Px <= -B1280 Then 'Then 1280
                 ch_Back3_0_0_Wdu00_Px = 0
             End If
         End If
@@ -261,7 +261,7 @@ Partial Public Class Form1
                 ch_Back4_0_0_Bou00_Px += ch_Back4_0_0_Bou00_Dx
                 ch_Back4_0_0_Bou00_Py = ch_Back4_0_0_Bou00_Dy
             End If
-            If ch_Back4_0_0_Bou00_Px <= -1280 Then 'Then 1280
+            If ch_Back4_0_0_Bou00_Px <= -B1280 Then 'Then 1280
                 ch_Back4_0_0_Bou00_Px = 0
             End If
         End If
@@ -285,7 +285,7 @@ Partial Public Class Form1
                 ch_Back6_0_0_Bou00_Px += ch_Back6_0_0_Bou00_Dx
                 ch_Back6_0_0_Bou00_Py = ch_Back6_0_0_Bou00_Dy
             End If
-            If ch_Back6_0_0_Bou00_Px <= -1280 Then 'Then 1280
+            If ch_Back6_0_0_Bou00_Px <= -B1280 Then 'Then 1280
                 ch_Back6_0_0_Bou00_Px = 0
             End If
 

@@ -21,7 +21,7 @@ Partial Public Class Form1
                     ' A slot respawns only while the frame count is 200 to 6800 and its X is 60 to
                     ' 1180, both ends inclusive. VB's And does not short-circuit, so Px(h) is read
                     ' even outside the time window.
-                    If (m_GameTime >= 200 And m_GameTime <= 6800) And (ch_Teki1_1_Px(h) >= 60 And ch_Teki1_1_Px(h) <= 1280 - 100) Then
+                    If (m_GameTime >= 200 And m_GameTime <= 6800) And (ch_Teki1_1_Px(h) >= 60 And ch_Teki1_1_Px(h) <= B1280 - 100) Then
                         SetTeki1_1_V1_Val3_0_0(h)  '空間初期化(３Ｄシューティングモード) 
                     End If
                 Next
@@ -44,7 +44,7 @@ Partial Public Class Form1
             If m_Game_Level >= 3 Then
                 ' Same rule as stage 4, with the Val4 set and move pair.
                 For h As Integer = 0 To 19
-                    If (m_GameTime >= 200 And m_GameTime <= 6800) And (ch_Teki1_1_Px(h) >= 60 And ch_Teki1_1_Px(h) <= 1280 - 100) Then
+                    If (m_GameTime >= 200 And m_GameTime <= 6800) And (ch_Teki1_1_Px(h) >= 60 And ch_Teki1_1_Px(h) <= B1280 - 100) Then
                         SetTeki1_1_V1_Val4_0_0(h)  '空間初期化(３Ｄシューティングモード) 
                     End If
                 Next
@@ -66,7 +66,7 @@ Partial Public Class Form1
             If m_Game_Level >= 3 Then
                 ' Same rule as stage 4, with the Val5 set and move pair.
                 For h As Integer = 0 To 19
-                    If (m_GameTime >= 200 And m_GameTime <= 6800) And (ch_Teki1_1_Px(h) >= 60 And ch_Teki1_1_Px(h) <= 1280 - 100) Then
+                    If (m_GameTime >= 200 And m_GameTime <= 6800) And (ch_Teki1_1_Px(h) >= 60 And ch_Teki1_1_Px(h) <= B1280 - 100) Then
                         SetTeki1_1_V1_Val5_0_0(h)  '空間初期化(３Ｄシューティングモード) 
                     End If
                 Next
@@ -88,7 +88,7 @@ Partial Public Class Form1
             If m_Game_Level >= 3 Then
                 ' Same rule as stage 4, with the Val6 set and move pair.
                 For h As Integer = 0 To 19
-                    If (m_GameTime >= 200 And m_GameTime <= 6800) And (ch_Teki1_1_Px(h) >= 60 And ch_Teki1_1_Px(h) <= 1280 - 100) Then
+                    If (m_GameTime >= 200 And m_GameTime <= 6800) And (ch_Teki1_1_Px(h) >= 60 And ch_Teki1_1_Px(h) <= B1280 - 100) Then
                         SetTeki1_1_V1_Val6_0_0(h)  '空間初期化(３Ｄシューティングモード) 
                     End If
                 Next
@@ -133,7 +133,7 @@ Partial Public Class Form1
             g = Graphics.FromImage(CanvasWork)
             g.Transform = e1
             ' It shrinks toward the centre at the spin-in rate. At t=36 the height reaches 0.
-            g.DrawImage(ImageCg, CInt(17.8 * (m_GameTime - (164 + Suu200))), CInt(10 * (m_GameTime - (164 + Suu200))), CInt(1280 - 35.6 * (m_GameTime - (164 + Suu200))), B720 - 20 * (m_GameTime - (164 + Suu200)))
+            g.DrawImage(ImageCg, CInt(17.8 * (m_GameTime - (164 + Suu200))), CInt(10 * (m_GameTime - (164 + Suu200))), CInt(B1280 - 35.6 * (m_GameTime - (164 + Suu200))), B720 - 20 * (m_GameTime - (164 + Suu200)))
             g.Dispose()
             e1.Dispose()
         End If

@@ -204,7 +204,7 @@ Partial Public Class Form1
                     ' The bounds are uneven. x may go 60 px past either side (-60 to 1340), but y
                     ' may run from -600 to 1320, so a shot curving above or below the view stays
                     ' alive longer than one leaving sideways.
-                    If (ch_Teki1_1_Uw_V5_Val0_0_0_x(i0, i1) <= -60 Or ch_Teki1_1_Uw_V5_Val0_0_0_x(i0, i1) >= 1280 + 60 Or
+                    If (ch_Teki1_1_Uw_V5_Val0_0_0_x(i0, i1) <= -60 Or ch_Teki1_1_Uw_V5_Val0_0_0_x(i0, i1) >= B1280 + 60 Or
                         ch_Teki1_1_Uw_V5_Val0_0_0_y(i0, i1) <= -600 Or ch_Teki1_1_Uw_V5_Val0_0_0_y(i0, i1) >= 1120 + 200) Then
                         ' The finished shot is parked at (3830, 355) with zero speed; clearing
                         ' active frees the slot for PutTeki.
