@@ -210,7 +210,7 @@ Partial Public Class Form1
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 164 + Suu200 Then
             Dim g As Graphics
             g = Graphics.FromImage(CanvasWork)
-            g.DrawImage(ImageCg2, CInt(340), CInt(60), CInt(600), CInt(600))
+            g.DrawImage(ImageCg2, 340, 60, 600, 600)
             g.Dispose()
         End If
         If m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200 Then
@@ -240,7 +240,7 @@ Partial Public Class Form1
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 50 + Suu200 Then
             Dim g As Graphics
             g = Graphics.FromImage(CanvasWork)
-            g.DrawImage(ImageCg1, CInt(340), CInt(60), CInt(600), CInt(600))
+            g.DrawImage(ImageCg1, 340, 60, 600, 600)
             g.Dispose()
         End If
         ' It slides 70 pixels per frame sideways or 50 vertically, and by frame 70 (t=19) it is
@@ -250,25 +250,25 @@ Partial Public Class Form1
             If M_St = 0 Then
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
-                g.DrawImage(ImageCg1, CInt(340 - 70 * (m_GameTime - (51 + Suu200))), CInt(60), CInt(600), CInt(600))
+                g.DrawImage(ImageCg1, 340 - 70 * (m_GameTime - (51 + Suu200)), 60, 600, 600)
                 g.Dispose()
             End If
             If M_St = 1 Then
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
-                g.DrawImage(ImageCg1, CInt(340), CInt(60 - 50 * (m_GameTime - (51 + Suu200))), CInt(600), CInt(600))
+                g.DrawImage(ImageCg1, 340, 60 - 50 * (m_GameTime - (51 + Suu200)), 600, 600)
                 g.Dispose()
             End If
             If M_St = 2 Then
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
-                g.DrawImage(ImageCg1, CInt(340 + 70 * (m_GameTime - (51 + Suu200))), CInt(60), CInt(600), CInt(600))
+                g.DrawImage(ImageCg1, 340 + 70 * (m_GameTime - (51 + Suu200)), 60, 600, 600)
                 g.Dispose()
             End If
             If M_St = 3 Then
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
-                g.DrawImage(ImageCg1, CInt(340), CInt(60 + 50 * (m_GameTime - (51 + Suu200))), CInt(600), CInt(600))
+                g.DrawImage(ImageCg1, 340, 60 + 50 * (m_GameTime - (51 + Suu200)), 600, 600)
                 g.Dispose()
             End If
         End If
