@@ -118,14 +118,14 @@ Partial Public Class Form1
 
                     If ch_Teki1_1_Bw_U_V1_Val1_0_0_active(ie0, ie1) = 1 Then
                         If ch_Teki1_1_Bw_U_V1_Val1_0_0_bonbon(ie0, ie1) = 0 Then
-                            Dim g As New Drawing2D.Matrix
+                            Dim m As New Drawing2D.Matrix
                             ' The sprite is turned by the heading plus 180 degrees about the
                             ' shot's centre. CInt rounds the angle to a whole degree.
-                            g.RotateAt(CInt(180 + ch_Teki1_1_Bw_U_V1_Val1_0_0_dr(ie0, ie1) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_Bw_U_V1_Val1_0_0_x(ie0, ie1)), CInt(ch_Teki1_1_Bw_U_V1_Val1_0_0_y(ie0, ie1))))
+                            m.RotateAt(CInt(180 + ch_Teki1_1_Bw_U_V1_Val1_0_0_dr(ie0, ie1) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_Bw_U_V1_Val1_0_0_x(ie0, ie1)), CInt(ch_Teki1_1_Bw_U_V1_Val1_0_0_y(ie0, ie1))))
                             Dim gr As Graphics = Graphics.FromImage(CanvasWork)
                             ' The transform applies to both draws below, so the stock frame turns
                             ' with the shot.
-                            gr.Transform = g
+                            gr.Transform = m
 
                             ' The 46 by 16 sprite is centred on the shot, with its top-left at x -
                             ' 23, y - 8.
@@ -138,7 +138,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_Bw_U_V1_Val1_0_0_stf(ie0, ie1) = 0
                             End If
                             gr.Dispose()
-                            g.Dispose()
+                            m.Dispose()
 
                         End If
                     End If
@@ -153,10 +153,10 @@ Partial Public Class Form1
 
                     If ch_Teki1_1_Bw_U_V1_Val1_0_0_active(ie0, ie1) = 1 Then
                         If ch_Teki1_1_Bw_U_V1_Val1_0_0_bonbon(ie0, ie1) = 0 Then
-                            Dim g As New Drawing2D.Matrix
-                            g.RotateAt(CInt(180 + ch_Teki1_1_Bw_U_V1_Val1_0_0_dr(ie0, ie1) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_Bw_U_V1_Val1_0_0_x(ie0, ie1)), CInt(ch_Teki1_1_Bw_U_V1_Val1_0_0_y(ie0, ie1))))
+                            Dim m As New Drawing2D.Matrix
+                            m.RotateAt(CInt(180 + ch_Teki1_1_Bw_U_V1_Val1_0_0_dr(ie0, ie1) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_Bw_U_V1_Val1_0_0_x(ie0, ie1)), CInt(ch_Teki1_1_Bw_U_V1_Val1_0_0_y(ie0, ie1))))
                             Dim gr As Graphics = Graphics.FromImage(CanvasWork)
-                            gr.Transform = g
+                            gr.Transform = m
                             gr.DrawImage(PicSt1_Rb_y0_0_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Bw_U_V1_Val1_0_0_x(ie0, ie1) - 60 / 2), CInt(ch_Teki1_1_Bw_U_V1_Val1_0_0_y(ie0, ie1) - 18 / 2)), New Size(60, 18)), New Rectangle(New Point(0, 0), New Size(60, 18)), GraphicsUnit.Pixel)
 
                             'アニメーションストック
@@ -165,7 +165,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_Bw_U_V1_Val1_0_0_stf(ie0, ie1) = 0
                             End If
                             gr.Dispose()
-                            g.Dispose()
+                            m.Dispose()
 
                         End If
                     End If
@@ -182,10 +182,10 @@ Partial Public Class Form1
 
                     If ch_Teki1_1_Bw_U_V1_Val1_0_0_active(ie0, ie1) = 1 Then
                         If ch_Teki1_1_Bw_U_V1_Val1_0_0_bonbon(ie0, ie1) = 0 Then
-                            Dim g As New Drawing2D.Matrix
-                            g.RotateAt(CInt(180 + ch_Teki1_1_Bw_U_V1_Val1_0_0_dr(ie0, ie1) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_Bw_U_V1_Val1_0_0_x(ie0, ie1)), CInt(ch_Teki1_1_Bw_U_V1_Val1_0_0_y(ie0, ie1))))
+                            Dim m As New Drawing2D.Matrix
+                            m.RotateAt(CInt(180 + ch_Teki1_1_Bw_U_V1_Val1_0_0_dr(ie0, ie1) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_Bw_U_V1_Val1_0_0_x(ie0, ie1)), CInt(ch_Teki1_1_Bw_U_V1_Val1_0_0_y(ie0, ie1))))
                             Dim gr As Graphics = Graphics.FromImage(CanvasWork)
-                            gr.Transform = g
+                            gr.Transform = m
                             gr.DrawImage(PicSt1_Fbs0_13_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Bw_U_V1_Val1_0_0_x(ie0, ie1) - 52 / 2), CInt(ch_Teki1_1_Bw_U_V1_Val1_0_0_y(ie0, ie1) - 16 / 2)), New Size(52, 16)), New Rectangle(New Point(0, 0), New Size(52, 16)), GraphicsUnit.Pixel)
 
                             'アニメーションストック
@@ -194,7 +194,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_Bw_U_V1_Val1_0_0_stf(ie0, ie1) = 0
                             End If
                             gr.Dispose()
-                            g.Dispose()
+                            m.Dispose()
 
                         End If
                     End If
