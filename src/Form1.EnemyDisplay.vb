@@ -17,6 +17,7 @@ Partial Public Class Form1
         '----------------------------------------------------------------------
 
         Dim i3 As Integer
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
         '敵表示
         For i3 = 0 To ch_Teki1_1_MAX
@@ -67,56 +68,56 @@ Partial Public Class Form1
                         ' The sprite grows by 10 px per stage step, here to 50, and the offset
                         ' grows by 5, so the centre stays at (Px + 15, Py + 15).
                         If m_Back_No = 20 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak2y_Bkf1_1.Image,
+                            g.DrawImage(PicZak2y_Bkf1_1.Image,
                                                                      ch_Teki1_1_Px(i3) - 10 + 45, ch_Teki1_1_Py(i3) - 10 + 5,
                                                                      6 * ch_Teki1_1_BkfCnt1_1(i3), 40)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak2y.Image,
+                            g.DrawImage(PicZak2y.Image,
                                                          ch_Teki1_1_Px(i3) - 10, ch_Teki1_1_Py(i3) - 10,
                                                          50, 50)
                         End If
 
                         If m_Back_No = 30 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak3y_Bkf1_1.Image,
+                            g.DrawImage(PicZak3y_Bkf1_1.Image,
                                                                      ch_Teki1_1_Px(i3) - 15 + 45, ch_Teki1_1_Py(i3) - 15 + 8,
                                                                      9 * ch_Teki1_1_BkfCnt1_1(i3), 54)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak3y.Image,
+                            g.DrawImage(PicZak3y.Image,
                                                          ch_Teki1_1_Px(i3) - 15, ch_Teki1_1_Py(i3) - 15,
                                                          60, 60)
                         End If
 
                         If m_Back_No = 40 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak4y_Bkf1_1.Image,
+                            g.DrawImage(PicZak4y_Bkf1_1.Image,
                                                                      ch_Teki1_1_Px(i3) - 20 + 55, ch_Teki1_1_Py(i3) - 20 + 9,
                                                                      10 * ch_Teki1_1_BkfCnt1_1(i3), 46)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak4y.Image,
+                            g.DrawImage(PicZak4y.Image,
                                                                      ch_Teki1_1_Px(i3) - 20, ch_Teki1_1_Py(i3) - 20,
                                                                      70, 70)
                         End If
 
                         If m_Back_No = 50 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak5y_Bkf1_1.Image,
+                            g.DrawImage(PicZak5y_Bkf1_1.Image,
                                                                      ch_Teki1_1_Px(i3) - 25 + 60, ch_Teki1_1_Py(i3) - 25 + 8,
                                                                      10 * ch_Teki1_1_BkfCnt1_1(i3), 62)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak5y.Image,
+                            g.DrawImage(PicZak5y.Image,
                                                          ch_Teki1_1_Px(i3) - 25, ch_Teki1_1_Py(i3) - 25,
                                                          80, 80)
                         End If
 
                         If m_Back_No = 60 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak6y_Bkf1_1.Image,
+                            g.DrawImage(PicZak6y_Bkf1_1.Image,
                                           ch_Teki1_1_Px(i3) - 30 + 78, ch_Teki1_1_Py(i3) - 30 + 22,
                                           10 * ch_Teki1_1_BkfCnt1_1(i3), 68)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak6y.Image,
+                            g.DrawImage(PicZak6y.Image,
                                               ch_Teki1_1_Px(i3) - 30, ch_Teki1_1_Py(i3) - 30,
                                               90, 90)
                         End If
 
                         If m_Back_No = 70 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak7y_Bkf1_1.Image,
+                            g.DrawImage(PicZak7y_Bkf1_1.Image,
                                           ch_Teki1_1_Px(i3) - 35 + 88, ch_Teki1_1_Py(i3) - 35 + 27,
                                           12 * ch_Teki1_1_BkfCnt1_1(i3), 50)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak7y.Image,
+                            g.DrawImage(PicZak7y.Image,
                                               ch_Teki1_1_Px(i3) - 35, ch_Teki1_1_Py(i3) - 35,
                                               100, 100)
                         End If
@@ -132,17 +133,17 @@ Partial Public Class Form1
 
                             ' Kaihei_Cnt_Rt2_4 is called ahead of every draw for this slot, once
                             ' per frame, and only in the branch for the current stage.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak1y_Bkf1_1.Image,
+                            g.DrawImage(PicZak1y_Bkf1_1.Image,
                                                                      ch_Teki1_1_Px(i3) - 5 + 35, ch_Teki1_1_Py(i3) - 5 + 5,
                                                                      5 * ch_Teki1_1_BkfCnt1_1(i3), 26)
 
                             ' The pod moves 2 px left per unit of ch_Teki1_1_Rt1_2 and 2 px down
                             ' per unit of ch_Teki1_1_Rt1_3. With both at 3 it sits at (Px - 21, Py
                             ' + 11).
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak1y_ps1_1.Image,
+                            g.DrawImage(PicZak1y_ps1_1.Image,
                                                                      ch_Teki1_1_Px(i3) - 5 - 30 + 20 - 2 * ch_Teki1_1_Rt1_2(i3), ch_Teki1_1_Py(i3) - 5 + 10 + 2 * ch_Teki1_1_Rt1_3(i3),
                                                                      50, 20)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak1y.Image,
+                            g.DrawImage(PicZak1y.Image,
                                                                      ch_Teki1_1_Px(i3) - 5, ch_Teki1_1_Py(i3) - 5,
                                                                      40, 40)
                         End If
@@ -156,13 +157,13 @@ Partial Public Class Form1
                             ' From stage 20 on, the pod is drawn before the flame and body, so
                             ' both cover it. In stages 1 to 7 the flame goes first and the pod
                             ' covers it.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak2y_ps1_1.Image,
+                            g.DrawImage(PicZak2y_ps1_1.Image,
                                                                      ch_Teki1_1_Px(i3) - 10 - 40 + 20 - 2 * ch_Teki1_1_Rt1_2(i3), ch_Teki1_1_Py(i3) - 10 + 13 + 2 * ch_Teki1_1_Rt1_3(i3),
                                                                      60, 24)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak2y_Bkf1_1.Image,
+                            g.DrawImage(PicZak2y_Bkf1_1.Image,
                                                                      ch_Teki1_1_Px(i3) - 10 + 45, ch_Teki1_1_Py(i3) - 10 + 5,
                                                                      6 * ch_Teki1_1_BkfCnt1_1(i3), 40)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak2y.Image,
+                            g.DrawImage(PicZak2y.Image,
                                                                      ch_Teki1_1_Px(i3) - 10, ch_Teki1_1_Py(i3) - 10,
                                                                      50, 50)
                         End If
@@ -173,13 +174,13 @@ Partial Public Class Form1
                             '--------------------------------------------------------------
                             Kaihei_Cnt_Rt2_4(i3)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak3y_ps1_1.Image,
+                            g.DrawImage(PicZak3y_ps1_1.Image,
                                                                      ch_Teki1_1_Px(i3) - 15 - 45 + 20 - 2 * ch_Teki1_1_Rt1_2(i3), ch_Teki1_1_Py(i3) - 15 + 15 + 2 * ch_Teki1_1_Rt1_3(i3),
                                                                      80, 30)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak3y_Bkf1_1.Image,
+                            g.DrawImage(PicZak3y_Bkf1_1.Image,
                                                                      ch_Teki1_1_Px(i3) - 15 + 45, ch_Teki1_1_Py(i3) - 15 + 8,
                                                                      9 * ch_Teki1_1_BkfCnt1_1(i3), 54)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak3y.Image,
+                            g.DrawImage(PicZak3y.Image,
                                                          ch_Teki1_1_Px(i3) - 15, ch_Teki1_1_Py(i3) - 15,
                                                          60, 60)
                         End If
@@ -193,13 +194,13 @@ Partial Public Class Form1
                             ' At stage 40 the pod's vertical sway is 3 px per unit of
                             ' ch_Teki1_1_Rt1_3, and from stage 50 it is 4 px, against 2 px
                             ' earlier, so the sway grows with the sprite size.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak4y_ps1_1.Image,
+                            g.DrawImage(PicZak4y_ps1_1.Image,
                                                                      ch_Teki1_1_Px(i3) - 20 - 70 + 20 - 2 * ch_Teki1_1_Rt1_2(i3), ch_Teki1_1_Py(i3) - 20 + 18 + 3 * ch_Teki1_1_Rt1_3(i3),
                                                                      90, 34)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak4y_Bkf1_1.Image,
+                            g.DrawImage(PicZak4y_Bkf1_1.Image,
                                                                      ch_Teki1_1_Px(i3) - 20 + 55, ch_Teki1_1_Py(i3) - 20 + 9,
                                                                      10 * ch_Teki1_1_BkfCnt1_1(i3), 46)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak4y.Image,
+                            g.DrawImage(PicZak4y.Image,
                                                                      ch_Teki1_1_Px(i3) - 20, ch_Teki1_1_Py(i3) - 20,
                                                                      70, 70)
                         End If
@@ -210,13 +211,13 @@ Partial Public Class Form1
                             '--------------------------------------------------------------
                             Kaihei_Cnt_Rt2_4(i3)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak5y_ps1_1.Image,
+                            g.DrawImage(PicZak5y_ps1_1.Image,
                                                                      ch_Teki1_1_Px(i3) - 25 - 70 + 20 - 2 * ch_Teki1_1_Rt1_2(i3), ch_Teki1_1_Py(i3) - 25 + 20 + 4 * ch_Teki1_1_Rt1_3(i3),
                                                                      110, 40)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak5y_Bkf1_1.Image,
+                            g.DrawImage(PicZak5y_Bkf1_1.Image,
                                                                      ch_Teki1_1_Px(i3) - 25 + 60, ch_Teki1_1_Py(i3) - 25 + 8,
                                                                      10 * ch_Teki1_1_BkfCnt1_1(i3), 62)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak5y.Image,
+                            g.DrawImage(PicZak5y.Image,
                                                                      ch_Teki1_1_Px(i3) - 25, ch_Teki1_1_Py(i3) - 25,
                                                                      80, 80)
                         End If
@@ -227,13 +228,13 @@ Partial Public Class Form1
                             '--------------------------------------------------------------
                             Kaihei_Cnt_Rt2_4(i3)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak6y_ps1_1.Image,
+                            g.DrawImage(PicZak6y_ps1_1.Image,
                                                                      ch_Teki1_1_Px(i3) - 30 - 84 + 20 - 2 * ch_Teki1_1_Rt1_2(i3), ch_Teki1_1_Py(i3) - 30 + 25 + 4 * ch_Teki1_1_Rt1_3(i3),
                                                                      120, 40)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak6y_Bkf1_1.Image,
+                            g.DrawImage(PicZak6y_Bkf1_1.Image,
                                               ch_Teki1_1_Px(i3) - 30 + 78, ch_Teki1_1_Py(i3) - 30 + 22,
                                               10 * ch_Teki1_1_BkfCnt1_1(i3), 68)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak6y.Image,
+                            g.DrawImage(PicZak6y.Image,
                                                           ch_Teki1_1_Px(i3) - 30, ch_Teki1_1_Py(i3) - 30,
                                                           90, 90)
                         End If
@@ -244,13 +245,13 @@ Partial Public Class Form1
                             '--------------------------------------------------------------
                             Kaihei_Cnt_Rt2_4(i3)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak7y_ps1_1.Image,
+                            g.DrawImage(PicZak7y_ps1_1.Image,
                                                                      ch_Teki1_1_Px(i3) - 35 - 94 + 20 - 2 * ch_Teki1_1_Rt1_2(i3), ch_Teki1_1_Py(i3) - 35 + 25 + 4 * ch_Teki1_1_Rt1_3(i3),
                                                                      130, 50)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak7y_Bkf1_1.Image,
+                            g.DrawImage(PicZak7y_Bkf1_1.Image,
                                           ch_Teki1_1_Px(i3) - 35 + 88, ch_Teki1_1_Py(i3) - 35 + 27,
                                           12 * ch_Teki1_1_BkfCnt1_1(i3), 50)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak7y.Image,
+                            g.DrawImage(PicZak7y.Image,
                                               ch_Teki1_1_Px(i3) - 35, ch_Teki1_1_Py(i3) - 35,
                                               100, 100)
                         End If
@@ -261,65 +262,65 @@ Partial Public Class Form1
                     ' transform.
                     If i3 >= 10 And i3 <= 19 Then
                         If m_Back_No >= 1 And m_Back_No <= 7 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak1y_Bkf1_1.Image,
+                            g.DrawImage(PicZak1y_Bkf1_1.Image,
                                                                      ch_Teki1_1_Px(i3) - 5 + 35, ch_Teki1_1_Py(i3) - 5 + 5,
                                                                      5 * ch_Teki1_1_BkfCnt1_1(i3), 26)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak1y.Image,
+                            g.DrawImage(PicZak1y.Image,
                                                                      ch_Teki1_1_Px(i3) - 5, ch_Teki1_1_Py(i3) - 5,
                                                                      40, 40)
                         End If
 
                         If m_Back_No = 20 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak2y_Bkf1_1.Image,
+                            g.DrawImage(PicZak2y_Bkf1_1.Image,
                                                                      ch_Teki1_1_Px(i3) - 10 + 45, ch_Teki1_1_Py(i3) - 10 + 5,
                                                                      6 * ch_Teki1_1_BkfCnt1_1(i3), 40)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak2y.Image,
+                            g.DrawImage(PicZak2y.Image,
                                                          ch_Teki1_1_Px(i3) - 10, ch_Teki1_1_Py(i3) - 10,
                                                          50, 50)
                         End If
 
                         If m_Back_No = 30 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak3y_Bkf1_1.Image,
+                            g.DrawImage(PicZak3y_Bkf1_1.Image,
                                                                      ch_Teki1_1_Px(i3) - 15 + 45, ch_Teki1_1_Py(i3) - 15 + 8,
                                                                      9 * ch_Teki1_1_BkfCnt1_1(i3), 54)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak3y.Image,
+                            g.DrawImage(PicZak3y.Image,
                                                          ch_Teki1_1_Px(i3) - 15, ch_Teki1_1_Py(i3) - 15,
                                                          60, 60)
                         End If
 
                         If m_Back_No = 40 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak4y_Bkf1_1.Image,
+                            g.DrawImage(PicZak4y_Bkf1_1.Image,
                                                                      ch_Teki1_1_Px(i3) - 20 + 55, ch_Teki1_1_Py(i3) - 20 + 9,
                                                                      10 * ch_Teki1_1_BkfCnt1_1(i3), 46)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak4y.Image,
+                            g.DrawImage(PicZak4y.Image,
                                                                      ch_Teki1_1_Px(i3) - 20, ch_Teki1_1_Py(i3) - 20,
                                                                      70, 70)
                         End If
 
                         If m_Back_No = 50 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak5y_Bkf1_1.Image,
+                            g.DrawImage(PicZak5y_Bkf1_1.Image,
                                                                      ch_Teki1_1_Px(i3) - 25 + 60, ch_Teki1_1_Py(i3) - 25 + 8,
                                                                      10 * ch_Teki1_1_BkfCnt1_1(i3), 62)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak5y.Image,
+                            g.DrawImage(PicZak5y.Image,
                                                          ch_Teki1_1_Px(i3) - 25, ch_Teki1_1_Py(i3) - 25,
                                                          80, 80)
                         End If
 
                         If m_Back_No = 60 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak6y_Bkf1_1.Image,
+                            g.DrawImage(PicZak6y_Bkf1_1.Image,
                                           ch_Teki1_1_Px(i3) - 30 + 78, ch_Teki1_1_Py(i3) - 30 + 22,
                                           10 * ch_Teki1_1_BkfCnt1_1(i3), 68)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak6y.Image,
+                            g.DrawImage(PicZak6y.Image,
                                               ch_Teki1_1_Px(i3) - 30, ch_Teki1_1_Py(i3) - 30,
                                               90, 90)
                         End If
 
                         If m_Back_No = 70 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak7y_Bkf1_1.Image,
+                            g.DrawImage(PicZak7y_Bkf1_1.Image,
                                           ch_Teki1_1_Px(i3) - 35 + 88, ch_Teki1_1_Py(i3) - 35 + 27,
                                           12 * ch_Teki1_1_BkfCnt1_1(i3), 50)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak7y.Image,
+                            g.DrawImage(PicZak7y.Image,
                                               ch_Teki1_1_Px(i3) - 35, ch_Teki1_1_Py(i3) - 35,
                                               100, 100)
                         End If
@@ -335,35 +336,35 @@ Partial Public Class Form1
                         '--------------------------------------------------------------
                         Kaihei_Cnt_Rt2_4(i3)
 
-                        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Ks_Zak0_3.Image,
+                        g.DrawImage(PicSt1_Ks_Zak0_3.Image,
                                                                  ch_Teki1_1_Px(i3) - 15 - 74 - 3, ch_Teki1_1_Py(i3) - 15 + 21 + 5,
                                                                  40, 40)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Ks_Zak0_2.Image,
+                        g.DrawImage(PicSt1_Ks_Zak0_2.Image,
                                                                  ch_Teki1_1_Px(i3) - 15 - 74, ch_Teki1_1_Py(i3) - 15 + 21,
                                                                  120, 40)
                         ' The body is drawn after its two rear parts so it covers them.
-                        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Ks_Zak0_0.Image,
+                        g.DrawImage(PicSt1_Ks_Zak0_0.Image,
                                                                  ch_Teki1_1_Px(i3) - 15, ch_Teki1_1_Py(i3) - 15,
                                                                  60, 60)
 
-                        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Ks_Zak0_4.Image,
+                        g.DrawImage(PicSt1_Ks_Zak0_4.Image,
                                                                  ch_Teki1_1_Px(i3) - 15 - 74 - 3 - 55, ch_Teki1_1_Py(i3) - 15 + 21 + 5 + 12,
                                                                  80, 40)
                         ' The long part slides 5 px left per unit of ch_Teki1_1_Rt1_2. The second
                         ' body below moves across with ch_Teki1_1_Rt1_3 and down with
                         ' ch_Teki1_1_Rt1_2.
-                        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Ks_Zak0_5.Image,
+                        g.DrawImage(PicSt1_Ks_Zak0_5.Image,
                                                                  ch_Teki1_1_Px(i3) - 15 - 74 - 3 - 55 - 93 + 50 - 5 * ch_Teki1_1_Rt1_2(i3), ch_Teki1_1_Py(i3) - 15 + 21 + 5 + 12 + 30,
                                                                  160, 20)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Ks_Zak0_0.Image,
+                        g.DrawImage(PicSt1_Ks_Zak0_0.Image,
                                                                  ch_Teki1_1_Px(i3) - 15 - 44 + 30 - 3 * ch_Teki1_1_Rt1_3(i3), ch_Teki1_1_Py(i3) - 15 + 40 - 10 + ch_Teki1_1_Rt1_2(i3),
                                                                  60, 60)
                         ' The flame grows 11 px per count and rides up and down with the upper
                         ' part, whose y moves 4 px per unit of ch_Teki1_1_Rt1_3.
-                        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Ks_Zak0_1_Bkf00.Image,
+                        g.DrawImage(PicSt1_Ks_Zak0_1_Bkf00.Image,
                                                                  ch_Teki1_1_Px(i3) - 15 + 31 + 52, ch_Teki1_1_Py(i3) - 15 + 12 - 40 + 4 * ch_Teki1_1_Rt1_3(i3) + 15,
                                                                  11 * ch_Teki1_1_BkfCnt1_1(i3), 36)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Ks_Zak0_1.Image,
+                        g.DrawImage(PicSt1_Ks_Zak0_1.Image,
                                                                  ch_Teki1_1_Px(i3) - 15 + 31, ch_Teki1_1_Py(i3) - 15 + 12 - 40 + 4 * ch_Teki1_1_Rt1_3(i3),
                                                                  60, 80)
                     End If
@@ -375,15 +376,15 @@ Partial Public Class Form1
                         '--------------------------------------------------------------
                         Kaihei_Cnt_Rt2_4(i3)
 
-                        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Ks_Zak0_0_Op0_1.Image,
+                        g.DrawImage(PicSt1_Ks_Zak0_0_Op0_1.Image,
                                                                  ch_Teki1_1_Px(i3) - 5 - 30 + 20 - 2 * ch_Teki1_1_Rt1_2(i3), ch_Teki1_1_Py(i3) - 5 + 10 + ch_Teki1_1_Rt1_3(i3),
                                                                  40, 20)
                         ' The flame grows 6 px per count and starts 5 px inside the body's right
                         ' edge, like the small craft.
-                        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Ks_Zak0_0_Op0_1_Bkf00.Image,
+                        g.DrawImage(PicSt1_Ks_Zak0_0_Op0_1_Bkf00.Image,
                                                                  ch_Teki1_1_Px(i3) - 5 + 35, ch_Teki1_1_Py(i3) - 5 + 8,
                                                                  6 * ch_Teki1_1_BkfCnt1_1(i3), 18)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicZak1y.Image,
+                        g.DrawImage(PicZak1y.Image,
                                                                  ch_Teki1_1_Px(i3) - 5, ch_Teki1_1_Py(i3) - 5,
                                                                  40, 40)
                     End If
@@ -398,48 +399,48 @@ Partial Public Class Form1
                         ' Every part from here through the Zak1_8 part is shifted left by
                         ' ch_Teki1_1_V4_Val0_0_0_MAX, so they move as a group. The front parts
                         ' drawn after them do not use it.
-                        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Ks_Zak1_4.Image,
+                        g.DrawImage(PicSt1_Ks_Zak1_4.Image,
                                                                  ch_Teki1_1_Px(i3) - 65 - ch_Teki1_1_V4_Val0_0_0_MAX - 11 - 29, ch_Teki1_1_Py(i3) - 30 + 22 - 10 + 11,
                                                                  40, 40)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Ks_Zak1_7.Image,
+                        g.DrawImage(PicSt1_Ks_Zak1_7.Image,
                                                                  ch_Teki1_1_Px(i3) - 65 - ch_Teki1_1_V4_Val0_0_0_MAX - 11 - 29 - 52 - 13 - 120 + 50 - 5 * ch_Teki1_1_Rt1_3(i3), ch_Teki1_1_Py(i3) - 30 + 22 - 10 + 11 + 28 - 9 + 9 + 30 - 3 * ch_Teki1_1_Rt1_2(i3),
                                                                  160, 20)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Ks_Zak1_4.Image,
+                        g.DrawImage(PicSt1_Ks_Zak1_4.Image,
                                                                  ch_Teki1_1_Px(i3) - 65 - ch_Teki1_1_V4_Val0_0_0_MAX - 11 - 29 - 52 - 13 + 50 - 5 * ch_Teki1_1_Rt1_2(i3), ch_Teki1_1_Py(i3) - 30 + 22 - 10 + 11 + 28 - 9,
                                                                  40, 40)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Ks_Zak1_5.Image,
+                        g.DrawImage(PicSt1_Ks_Zak1_5.Image,
                                                                  ch_Teki1_1_Px(i3) - 65 - ch_Teki1_1_V4_Val0_0_0_MAX - 11 - 29 - 52, ch_Teki1_1_Py(i3) - 30 + 22 - 10 + 11 + 28,
                                                                  80, 40)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Ks_Zak1_3.Image,
+                        g.DrawImage(PicSt1_Ks_Zak1_3.Image,
                                                                  ch_Teki1_1_Px(i3) - 65 - ch_Teki1_1_V4_Val0_0_0_MAX - 11, ch_Teki1_1_Py(i3) - 30 + 22 - 10,
                                                                  40, 60)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Ks_Zak1_2.Image,
+                        g.DrawImage(PicSt1_Ks_Zak1_2.Image,
                                                                  ch_Teki1_1_Px(i3) - 65 - ch_Teki1_1_V4_Val0_0_0_MAX, ch_Teki1_1_Py(i3) - 30 + 22,
                                                                  120, 50)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Ks_Zak1_6.Image,
+                        g.DrawImage(PicSt1_Ks_Zak1_6.Image,
                                                                  ch_Teki1_1_Px(i3) - 65 - ch_Teki1_1_V4_Val0_0_0_MAX + 24, ch_Teki1_1_Py(i3) - 30 + 22 + 29,
                                                                  60, 60)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Ks_Zak1_8.Image,
+                        g.DrawImage(PicSt1_Ks_Zak1_8.Image,
                                                                  ch_Teki1_1_Px(i3) - 65 - ch_Teki1_1_V4_Val0_0_0_MAX + 24 + 24, ch_Teki1_1_Py(i3) - 30 + 22 + 29 + 19,
                                                                  148, 74)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Ks_Zak1_6.Image,
+                        g.DrawImage(PicSt1_Ks_Zak1_6.Image,
                                                                  ch_Teki1_1_Px(i3) - 65 + 77 - 30 + 3 * ch_Teki1_1_Rt1_3(i3), ch_Teki1_1_Py(i3) - 30 - 37 + 20 - 2 * ch_Teki1_1_Rt1_2(i3) - 40 + 4 * ch_Teki1_1_Rt1_3(i3),
                                                                  60, 60)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Ks_Zak1_7.Image,
+                        g.DrawImage(PicSt1_Ks_Zak1_7.Image,
                                                                   ch_Teki1_1_Px(i3) - 65 + 77 - 55 - 30 + 3 * ch_Teki1_1_Rt1_3(i3) - 60 + 6 * ch_Teki1_1_Rt1_3(i3), ch_Teki1_1_Py(i3) - 30 - 37 + 6 + 20 - 2 * ch_Teki1_1_Rt1_2(i3) - 40 + 4 * ch_Teki1_1_Rt1_3(i3),
                                                                   160, 20)
                         ' The main body and the parts around it share a shift of 3 px right and 4
                         ' px down per unit of ch_Teki1_1_Rt1_3, which keeps them together. Some of
                         ' them add further sway.
-                        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Ks_Zak1_0.Image,
+                        g.DrawImage(PicSt1_Ks_Zak1_0.Image,
                                                                  ch_Teki1_1_Px(i3) - 65 - 30 + 3 * ch_Teki1_1_Rt1_3(i3), ch_Teki1_1_Py(i3) - 30 - 40 + 4 * ch_Teki1_1_Rt1_3(i3),
                                                                  160, 90)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Ks_Zak1_1_Bkf00.Image,
+                        g.DrawImage(PicSt1_Ks_Zak1_1_Bkf00.Image,
                                                                  ch_Teki1_1_Px(i3) - 65 + 118 - 30 + 3 * ch_Teki1_1_Rt1_3(i3) + 88, ch_Teki1_1_Py(i3) - 30 - 80 + 8 * ch_Teki1_1_Rt1_2(i3) - 40 + 4 * ch_Teki1_1_Rt1_3(i3) + 22,
                                                                  17 * ch_Teki1_1_BkfCnt1_1(i3), 52)
                         ' This is drawn last so it covers its flame, whose left end starts 88 px
                         ' into this 100-px part.
-                        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Ks_Zak1_1.Image,
+                        g.DrawImage(PicSt1_Ks_Zak1_1.Image,
                                                                  ch_Teki1_1_Px(i3) - 65 + 118 - 30 + 3 * ch_Teki1_1_Rt1_3(i3), ch_Teki1_1_Py(i3) - 30 - 80 + 8 * ch_Teki1_1_Rt1_2(i3) - 40 + 4 * ch_Teki1_1_Rt1_3(i3),
                                                                  100, 120)
                     End If
@@ -453,16 +454,16 @@ Partial Public Class Form1
 
                         ' The fittings drawn first lie beneath the body drawn last. This fitting
                         ' and the Zak1_5 part share the same sway.
-                        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Ks_Zak1_0_Op0_2.Image,
+                        g.DrawImage(PicSt1_Ks_Zak1_0_Op0_2.Image,
                                                                  ch_Teki1_1_Px(i3) - 5 - 54 + 20 - 2 * ch_Teki1_1_Rt1_2(i3) + 62, ch_Teki1_1_Py(i3) - 5 + 26 - 20 + 2 * ch_Teki1_1_Rt1_3(i3) + 12,
                                                                  40, 24)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Ks_Zak1_5.Image,
+                        g.DrawImage(PicSt1_Ks_Zak1_5.Image,
                                                                  ch_Teki1_1_Px(i3) - 5 - 54 + 20 - 2 * ch_Teki1_1_Rt1_2(i3), ch_Teki1_1_Py(i3) - 5 + 26 - 20 + 2 * ch_Teki1_1_Rt1_3(i3),
                                                                  80, 40)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Ks_Zak1_0_Op0_1_Bkf00.Image,
+                        g.DrawImage(PicSt1_Ks_Zak1_0_Op0_1_Bkf00.Image,
                                                                  ch_Teki1_1_Px(i3) - 5 + 35, ch_Teki1_1_Py(i3) - 5 + 8,
                                                                  6 * ch_Teki1_1_BkfCnt1_1(i3), 18)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicZak1y.Image,
+                        g.DrawImage(PicZak1y.Image,
                                                                  ch_Teki1_1_Px(i3) - 5, ch_Teki1_1_Py(i3) - 5,
                                                                  40, 40)
                     End If
@@ -564,14 +565,14 @@ Partial Public Class Form1
                             g_St1_Rb_y0_Rtk2_1.Dispose()
                             m_St1_Rb_y0_Rtk2_1.Dispose()
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Rb_y0_0_Bkf00.Image,
+                            g.DrawImage(PicSt1_Rb_y0_0_Bkf00.Image,
                                                      ch_Teki1_1_Px(i3) - 226 + 274, ch_Teki1_1_Py(i3) - 117 + ch_Teki1_1_MAX,
                                                      80 - 8 * ch_Teki1_1_BkfCnt1_1(i3), 16)
 
                             ' The body is drawn untransformed after the first rotating part, so it
                             ' covers that part's root. It comes before the mirrored copy, which
                             ' lands on top of it.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Rb_y0_0.Image,
+                            g.DrawImage(PicSt1_Rb_y0_0.Image,
                                                     ch_Teki1_1_Px(i3) - 226, ch_Teki1_1_Py(i3) - 117,
                                                     482, 264)
 
@@ -634,8 +635,7 @@ Partial Public Class Form1
                     '//追加2023y01m19d
                     If i3 = ch_Teki1_1_MAX Then
                         ' The boss slot draws only on stages 1 to 7. Parts drawn through a rotated
-                        ' Graphics turn. Parts drawn from a fresh Graphics.FromImage start with no
-                        ' transform and stay upright.
+                        ' Graphics turn. Parts drawn through g have no transform and stay upright.
                         If m_Back_No >= 1 And m_Back_No <= 7 Then
 
 
@@ -667,9 +667,9 @@ Partial Public Class Form1
                                                      80, 40)
                             g_St1_Fbs0_Rtk2_3.Dispose()
                             m_St1_Fbs0_Rtk2_3.Dispose()
-                            ' A fresh Graphics has no transform, so this mount stays still while
+                            ' g has no transform, so this mount stays still while
                             ' the arm drawn just before it turns.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_1.Image,
+                            g.DrawImage(PicSt1_Fbs0_1.Image,
                                                      ch_Teki1_1_Px(i3) - 25 - 48, ch_Teki1_1_Py(i3) - 20 - 19,
                                                      100, 60)
 
@@ -696,20 +696,20 @@ Partial Public Class Form1
                                                      80, 40)
                             g_St1_Fbs0_Rtk2_1.Dispose()
                             m_St1_Fbs0_Rtk2_1.Dispose()
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_1.Image,
+                            g.DrawImage(PicSt1_Fbs0_1.Image,
                                                      ch_Teki1_1_Px(i3) - 25 - 48 - 57, ch_Teki1_1_Py(i3) - 20 - 19 - 17,
                                                      100, 60)
 
                             '////////////////////////////////////////////////////////////////////////////////////////
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_2.Image,
+                            g.DrawImage(PicSt1_Fbs0_2.Image,
                                                     ch_Teki1_1_Px(i3) - 25 - 48 - 11, ch_Teki1_1_Py(i3) - 20 - 19 + 32,
                                                     40, 40)
 
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_6.Image,
+                            g.DrawImage(PicSt1_Fbs0_6.Image,
                                                     ch_Teki1_1_Px(i3) - 25 + 50, ch_Teki1_1_Py(i3) - 20 + 1,
                                                     80, 70)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_0.Image,
+                            g.DrawImage(PicSt1_Fbs0_0.Image,
                                                     ch_Teki1_1_Px(i3) - 25, ch_Teki1_1_Py(i3) - 20,
                                                     80, 70)
 
@@ -731,7 +731,7 @@ Partial Public Class Form1
                                                      140, 28)
                             g_St1_Fbs0_Rtk2_8.Dispose()
                             m_St1_Fbs0_Rtk2_8.Dispose()
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_7.Image,
+                            g.DrawImage(PicSt1_Fbs0_7.Image,
                                                      ch_Teki1_1_Px(i3) - 25 + 18, ch_Teki1_1_Py(i3) - 20 + 25,
                                                      120, 90)
 
@@ -758,14 +758,14 @@ Partial Public Class Form1
                             g_St1_Fbs0_Rtk2_9.Dispose()
                             m_St1_Fbs0_Rtk2_9.Dispose()
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_10.Image,
+                            g.DrawImage(PicSt1_Fbs0_10.Image,
                                                     ch_Teki1_1_Px(i3) - 25 + 43, ch_Teki1_1_Py(i3) - 20 - 27,
                                                     60, 40)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_11.Image,
+                            g.DrawImage(PicSt1_Fbs0_11.Image,
                                                     ch_Teki1_1_Px(i3) - 25 + 43 + 1, ch_Teki1_1_Py(i3) - 20 - 27 - 35,
                                                     120, 70)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_12.Image,
+                            g.DrawImage(PicSt1_Fbs0_12.Image,
                                                     ch_Teki1_1_Px(i3) - 25 + 43 + 1 + 49, ch_Teki1_1_Py(i3) - 20 - 27 - 35 - 42,
                                                     160, 90)
 
@@ -829,7 +829,7 @@ Partial Public Class Form1
                                                      240, 30)
                             g_St1_Fbs0_Rtk2_27.Dispose()
                             m_St1_Fbs0_Rtk2_27.Dispose()
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_14.Image,
+                            g.DrawImage(PicSt1_Fbs0_14.Image,
                                                      ch_Teki1_1_Px(i3) - 25 + 43 + 1 + 49 + 131 - 3 * ch_Teki1_1_Rtk1_4(i3) + 60, ch_Teki1_1_Py(i3) - 20 - 27 - 35 - 42 - 44 - 2 * ch_Teki1_1_Rtk1_4(i3) + 78,
                                                      240, 30)
 
@@ -857,7 +857,7 @@ Partial Public Class Form1
                             ' plates around it. It moves 3 px left and 2 px up per step of
                             ' ch_Teki1_1_Rtk1_4, the same shift built into every pivot above, so
                             ' all these parts travel together.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_13.Image,
+                            g.DrawImage(PicSt1_Fbs0_13.Image,
                                                     ch_Teki1_1_Px(i3) - 25 + 43 + 1 + 49 + 131 - 3 * ch_Teki1_1_Rtk1_4(i3), ch_Teki1_1_Py(i3) - 20 - 27 - 35 - 42 - 44 - 2 * ch_Teki1_1_Rtk1_4(i3),
                                                     110, 170)
 
@@ -911,6 +911,7 @@ Partial Public Class Form1
             End If
 
         Next
+        g.Dispose()
         '----------------------------------------------------------------------
 
     End Sub
