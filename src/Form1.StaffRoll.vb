@@ -56,6 +56,7 @@ Partial Public Class Form1
 					Dim f As System.Drawing.Font = New System.Drawing.Font("Geneva", 11, System.Drawing.FontStyle.Bold)
 					Dim f2 As System.Drawing.Font = New System.Drawing.Font("Geneva", 12, System.Drawing.FontStyle.Bold)
 					Dim textBrush As New System.Drawing.SolidBrush(System.Drawing.Color.Yellow)
+					Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
 
 					' A row jitters only while its screen y is between 160 and 320, both ends
 					' inclusive. Row k tests Py against that band shifted by its offset, so it
@@ -66,66 +67,66 @@ Partial Public Class Form1
 						' most likely. The point is rebuilt from the true position every frame, so
 						' the shake never accumulates.
 						Dim p1 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", f, textBrush, p1)
+						g.DrawString("STAFF ROLL", f, textBrush, p1)
 					Else
 						Dim p1 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", f, textBrush, p1)
+						g.DrawString("STAFF ROLL", f, textBrush, p1)
 					End If
 
 					If ch_StaffRoll1_1_Py >= 0 And ch_StaffRoll1_1_Py <= 160 Then
 						Dim p2 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 160 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Programing   K. Morgan", f, textBrush, p2)
+						g.DrawString("Programing   K. Morgan", f, textBrush, p2)
 					Else
 						Dim p2 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 160)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Programing   K. Morgan", f, textBrush, p2)
+						g.DrawString("Programing   K. Morgan", f, textBrush, p2)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -160 And ch_StaffRoll1_1_Py <= 0 Then
 						Dim p3 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 320 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("CG   Kenneth Morgan", f, textBrush, p3)
+						g.DrawString("CG   Kenneth Morgan", f, textBrush, p3)
 					Else
 						Dim p3 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 320)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("CG   Kenneth Morgan", f, textBrush, p3)
+						g.DrawString("CG   Kenneth Morgan", f, textBrush, p3)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -320 And ch_StaffRoll1_1_Py <= -160 Then
 						Dim p5 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 480 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("BGM  Nora Vale", f, textBrush, p5)
+						g.DrawString("BGM  Nora Vale", f, textBrush, p5)
 					Else
 						Dim p5 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 480)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("BGM  Nora Vale", f, textBrush, p5)
+						g.DrawString("BGM  Nora Vale", f, textBrush, p5)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -480 And ch_StaffRoll1_1_Py <= -320 Then
 						Dim p10 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 640 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Produce  Owen Brook", f, textBrush, p10)
+						g.DrawString("Produce  Owen Brook", f, textBrush, p10)
 					Else
 						Dim p10 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 640)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Produce  Owen Brook", f, textBrush, p10)
+						g.DrawString("Produce  Owen Brook", f, textBrush, p10)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -640 And ch_StaffRoll1_1_Py <= -480 Then
 						Dim p16 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 800 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Text  Mirel", f, textBrush, p16)
+						g.DrawString("Text  Mirel", f, textBrush, p16)
 					Else
 						Dim p16 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 800)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Text  Mirel", f, textBrush, p16)
+						g.DrawString("Text  Mirel", f, textBrush, p16)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -800 And ch_StaffRoll1_1_Py <= -640 Then
 						Dim p17 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 960 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Test Play   Sable Finch", f, textBrush, p17)
+						g.DrawString("Test Play   Sable Finch", f, textBrush, p17)
 					Else
 						Dim p17 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 960)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Test Play   Sable Finch", f, textBrush, p17)
+						g.DrawString("Test Play   Sable Finch", f, textBrush, p17)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -960 And ch_StaffRoll1_1_Py <= -800 Then
 						Dim p18 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 1120 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Hp  STARGLIDE GAME WORLD", f, textBrush, p18)
+						g.DrawString("Hp  STARGLIDE GAME WORLD", f, textBrush, p18)
 					Else
 						Dim p18 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1120)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Hp  STARGLIDE GAME WORLD", f, textBrush, p18)
+						g.DrawString("Hp  STARGLIDE GAME WORLD", f, textBrush, p18)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -1120 And ch_StaffRoll1_1_Py <= -960 Then
@@ -134,46 +135,47 @@ Partial Public Class Form1
 						' 160-pixel spacing and this band stay in step only while B1280 holds
 						' 1280.
 						Dim p19 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + B1280 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Hp  STARGLIDE STG COM", f, textBrush, p19)
+						g.DrawString("Hp  STARGLIDE STG COM", f, textBrush, p19)
 					Else
 						Dim p19 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + B1280)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Hp  STARGLIDE STG COM", f, textBrush, p19)
+						g.DrawString("Hp  STARGLIDE STG COM", f, textBrush, p19)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -1280 And ch_StaffRoll1_1_Py <= -1120 Then
 						Dim p20 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 1440 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Hp  ONLINE SABLE FINCH RHYTHM", f, textBrush, p20)
+						g.DrawString("Hp  ONLINE SABLE FINCH RHYTHM", f, textBrush, p20)
 					Else
 						Dim p20 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1440)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Hp  ONLINE SABLE FINCH RHYTHM", f, textBrush, p20)
+						g.DrawString("Hp  ONLINE SABLE FINCH RHYTHM", f, textBrush, p20)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -1440 And ch_StaffRoll1_1_Py <= -1280 Then
 						Dim p21 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 1600 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Blog  STARGLIDE BLOG", f, textBrush, p21)
+						g.DrawString("Blog  STARGLIDE BLOG", f, textBrush, p21)
 					Else
 						Dim p21 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1600)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Blog  STARGLIDE BLOG", f, textBrush, p21)
+						g.DrawString("Blog  STARGLIDE BLOG", f, textBrush, p21)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -1600 And ch_StaffRoll1_1_Py <= -1440 Then
 						Dim p22 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 1760 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Ci-en  STARGLIDE", f, textBrush, p22)
+						g.DrawString("Ci-en  STARGLIDE", f, textBrush, p22)
 					Else
 						Dim p22 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1760)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Ci-en  STARGLIDE", f, textBrush, p22)
+						g.DrawString("Ci-en  STARGLIDE", f, textBrush, p22)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -1760 And ch_StaffRoll1_1_Py <= -1600 Then
 						Dim p23 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 1920 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("(c)2025  STARGLIDE", f, textBrush, p23)
+						g.DrawString("(c)2025  STARGLIDE", f, textBrush, p23)
 					Else
 						Dim p23 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("(c)2025  STARGLIDE", f, textBrush, p23)
+						g.DrawString("(c)2025  STARGLIDE", f, textBrush, p23)
 					End If
 					f.Dispose()
 					f2.Dispose()
 					textBrush.Dispose()
+					g.Dispose()
 				End If
 
 				' This block uses the same rows, offsets and jitter bands as ship 1. Any change to
@@ -184,114 +186,116 @@ Partial Public Class Form1
 					Dim f As System.Drawing.Font = New System.Drawing.Font("Geneva", 11, System.Drawing.FontStyle.Bold)
 					Dim f2 As System.Drawing.Font = New System.Drawing.Font("Geneva", 12, System.Drawing.FontStyle.Bold)
 					Dim textBrush As New System.Drawing.SolidBrush(System.Drawing.Color.OrangeRed)
+					Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
 
 					If ch_StaffRoll1_1_Py >= 160 And ch_StaffRoll1_1_Py <= 320 Then
 						Dim p1 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", f, textBrush, p1)
+						g.DrawString("STAFF ROLL", f, textBrush, p1)
 					Else
 						Dim p1 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", f, textBrush, p1)
+						g.DrawString("STAFF ROLL", f, textBrush, p1)
 					End If
 
 					If ch_StaffRoll1_1_Py >= 0 And ch_StaffRoll1_1_Py <= 160 Then
 						Dim p2 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 160 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Programing   K. Morgan", f, textBrush, p2)
+						g.DrawString("Programing   K. Morgan", f, textBrush, p2)
 					Else
 						Dim p2 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 160)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Programing   K. Morgan", f, textBrush, p2)
+						g.DrawString("Programing   K. Morgan", f, textBrush, p2)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -160 And ch_StaffRoll1_1_Py <= 0 Then
 						Dim p3 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 320 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("CG   Kenneth Morgan", f, textBrush, p3)
+						g.DrawString("CG   Kenneth Morgan", f, textBrush, p3)
 					Else
 						Dim p3 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 320)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("CG   Kenneth Morgan", f, textBrush, p3)
+						g.DrawString("CG   Kenneth Morgan", f, textBrush, p3)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -320 And ch_StaffRoll1_1_Py <= -160 Then
 						Dim p5 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 480 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("BGM  Nora Vale", f, textBrush, p5)
+						g.DrawString("BGM  Nora Vale", f, textBrush, p5)
 					Else
 						Dim p5 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 480)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("BGM  Nora Vale", f, textBrush, p5)
+						g.DrawString("BGM  Nora Vale", f, textBrush, p5)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -480 And ch_StaffRoll1_1_Py <= -320 Then
 						Dim p11 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 640 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Produce  Owen Brook", f, textBrush, p11)
+						g.DrawString("Produce  Owen Brook", f, textBrush, p11)
 					Else
 						Dim p11 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 640)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Produce  Owen Brook", f, textBrush, p11)
+						g.DrawString("Produce  Owen Brook", f, textBrush, p11)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -640 And ch_StaffRoll1_1_Py <= -480 Then
 						Dim p16 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 800 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Text  Mirel", f, textBrush, p16)
+						g.DrawString("Text  Mirel", f, textBrush, p16)
 					Else
 						Dim p16 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 800)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Text  Mirel", f, textBrush, p16)
+						g.DrawString("Text  Mirel", f, textBrush, p16)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -800 And ch_StaffRoll1_1_Py <= -640 Then
 						Dim p17 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 960 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Test Play   Sable Finch", f, textBrush, p17)
+						g.DrawString("Test Play   Sable Finch", f, textBrush, p17)
 					Else
 						Dim p17 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 960)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Test Play   Sable Finch", f, textBrush, p17)
+						g.DrawString("Test Play   Sable Finch", f, textBrush, p17)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -960 And ch_StaffRoll1_1_Py <= -800 Then
 						Dim p18 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 1120 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Hp  STARGLIDE GAME WORLD", f, textBrush, p18)
+						g.DrawString("Hp  STARGLIDE GAME WORLD", f, textBrush, p18)
 					Else
 						Dim p18 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1120)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Hp  STARGLIDE GAME WORLD", f, textBrush, p18)
+						g.DrawString("Hp  STARGLIDE GAME WORLD", f, textBrush, p18)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -1120 And ch_StaffRoll1_1_Py <= -960 Then
 						Dim p19 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + B1280 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Hp  STARGLIDE STG COM", f, textBrush, p19)
+						g.DrawString("Hp  STARGLIDE STG COM", f, textBrush, p19)
 					Else
 						Dim p19 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + B1280)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Hp  STARGLIDE STG COM", f, textBrush, p19)
+						g.DrawString("Hp  STARGLIDE STG COM", f, textBrush, p19)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -1280 And ch_StaffRoll1_1_Py <= -1120 Then
 						Dim p20 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 1440 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Hp  ONLINE SABLE FINCH RHYTHM", f, textBrush, p20)
+						g.DrawString("Hp  ONLINE SABLE FINCH RHYTHM", f, textBrush, p20)
 					Else
 						Dim p20 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1440)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Hp  ONLINE SABLE FINCH RHYTHM", f, textBrush, p20)
+						g.DrawString("Hp  ONLINE SABLE FINCH RHYTHM", f, textBrush, p20)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -1440 And ch_StaffRoll1_1_Py <= -1280 Then
 						Dim p21 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 1600 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Blog  STARGLIDE BLOG", f, textBrush, p21)
+						g.DrawString("Blog  STARGLIDE BLOG", f, textBrush, p21)
 					Else
 						Dim p21 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1600)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Blog  STARGLIDE BLOG", f, textBrush, p21)
+						g.DrawString("Blog  STARGLIDE BLOG", f, textBrush, p21)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -1600 And ch_StaffRoll1_1_Py <= -1440 Then
 						Dim p22 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 1760 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Ci-en  STARGLIDE", f, textBrush, p22)
+						g.DrawString("Ci-en  STARGLIDE", f, textBrush, p22)
 					Else
 						Dim p22 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1760)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Ci-en  STARGLIDE", f, textBrush, p22)
+						g.DrawString("Ci-en  STARGLIDE", f, textBrush, p22)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -1760 And ch_StaffRoll1_1_Py <= -1600 Then
 						Dim p23 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 1920 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("(c)2025  STARGLIDE", f, textBrush, p23)
+						g.DrawString("(c)2025  STARGLIDE", f, textBrush, p23)
 					Else
 						Dim p23 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("(c)2025  STARGLIDE", f, textBrush, p23)
+						g.DrawString("(c)2025  STARGLIDE", f, textBrush, p23)
 					End If
 
 					f.Dispose()
 					f2.Dispose()
 					textBrush.Dispose()
+					g.Dispose()
 				End If
 				' This block uses the same rows, offsets and jitter bands as ships 1 and 2. Only
 				' the portrait and the cyan colour differ.
@@ -301,113 +305,115 @@ Partial Public Class Form1
 					Dim f As System.Drawing.Font = New System.Drawing.Font("Geneva", 11, System.Drawing.FontStyle.Bold)
 					Dim f2 As System.Drawing.Font = New System.Drawing.Font("Geneva", 12, System.Drawing.FontStyle.Bold)
 					Dim textBrush As New System.Drawing.SolidBrush(System.Drawing.Color.Cyan)
+					Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
 					If ch_StaffRoll1_1_Py >= 160 And ch_StaffRoll1_1_Py <= 320 Then
 						Dim p1 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", f, textBrush, p1)
+						g.DrawString("STAFF ROLL", f, textBrush, p1)
 					Else
 						Dim p1 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", f, textBrush, p1)
+						g.DrawString("STAFF ROLL", f, textBrush, p1)
 					End If
 
 					If ch_StaffRoll1_1_Py >= 0 And ch_StaffRoll1_1_Py <= 160 Then
 						Dim p2 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 160 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Programing   K. Morgan", f, textBrush, p2)
+						g.DrawString("Programing   K. Morgan", f, textBrush, p2)
 					Else
 						Dim p2 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 160)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Programing   K. Morgan", f, textBrush, p2)
+						g.DrawString("Programing   K. Morgan", f, textBrush, p2)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -160 And ch_StaffRoll1_1_Py <= 0 Then
 						Dim p3 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 320 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("CG   Kenneth Morgan", f, textBrush, p3)
+						g.DrawString("CG   Kenneth Morgan", f, textBrush, p3)
 					Else
 						Dim p3 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 320)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("CG   Kenneth Morgan", f, textBrush, p3)
+						g.DrawString("CG   Kenneth Morgan", f, textBrush, p3)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -320 And ch_StaffRoll1_1_Py <= -160 Then
 						Dim p5 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 480 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("BGM  Nora Vale", f, textBrush, p5)
+						g.DrawString("BGM  Nora Vale", f, textBrush, p5)
 					Else
 						Dim p5 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 480)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("BGM  Nora Vale", f, textBrush, p5)
+						g.DrawString("BGM  Nora Vale", f, textBrush, p5)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -480 And ch_StaffRoll1_1_Py <= -320 Then
 						Dim p12 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 640 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Produce  Owen Brook", f, textBrush, p12)
+						g.DrawString("Produce  Owen Brook", f, textBrush, p12)
 					Else
 						Dim p12 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 640)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Produce  Owen Brook", f, textBrush, p12)
+						g.DrawString("Produce  Owen Brook", f, textBrush, p12)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -640 And ch_StaffRoll1_1_Py <= -480 Then
 						Dim p16 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 800 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Text  Mirel", f, textBrush, p16)
+						g.DrawString("Text  Mirel", f, textBrush, p16)
 					Else
 						Dim p16 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 800)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Text  Mirel", f, textBrush, p16)
+						g.DrawString("Text  Mirel", f, textBrush, p16)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -800 And ch_StaffRoll1_1_Py <= -640 Then
 						Dim p17 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 960 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Test Play   Sable Finch", f, textBrush, p17)
+						g.DrawString("Test Play   Sable Finch", f, textBrush, p17)
 					Else
 						Dim p17 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 960)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Test Play   Sable Finch", f, textBrush, p17)
+						g.DrawString("Test Play   Sable Finch", f, textBrush, p17)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -960 And ch_StaffRoll1_1_Py <= -800 Then
 						Dim p18 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 1120 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Hp  STARGLIDE GAME WORLD", f, textBrush, p18)
+						g.DrawString("Hp  STARGLIDE GAME WORLD", f, textBrush, p18)
 					Else
 						Dim p18 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1120)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Hp  STARGLIDE GAME WORLD", f, textBrush, p18)
+						g.DrawString("Hp  STARGLIDE GAME WORLD", f, textBrush, p18)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -1120 And ch_StaffRoll1_1_Py <= -960 Then
 						Dim p19 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + B1280 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Hp  STARGLIDE STG COM", f, textBrush, p19)
+						g.DrawString("Hp  STARGLIDE STG COM", f, textBrush, p19)
 					Else
 						Dim p19 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + B1280)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Hp  STARGLIDE STG COM", f, textBrush, p19)
+						g.DrawString("Hp  STARGLIDE STG COM", f, textBrush, p19)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -1280 And ch_StaffRoll1_1_Py <= -1120 Then
 						Dim p20 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 1440 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Hp  ONLINE SABLE FINCH RHYTHM", f, textBrush, p20)
+						g.DrawString("Hp  ONLINE SABLE FINCH RHYTHM", f, textBrush, p20)
 					Else
 						Dim p20 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1440)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Hp  ONLINE SABLE FINCH RHYTHM", f, textBrush, p20)
+						g.DrawString("Hp  ONLINE SABLE FINCH RHYTHM", f, textBrush, p20)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -1440 And ch_StaffRoll1_1_Py <= -1280 Then
 						Dim p21 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 1600 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Blog  STARGLIDE BLOG", f, textBrush, p21)
+						g.DrawString("Blog  STARGLIDE BLOG", f, textBrush, p21)
 					Else
 						Dim p21 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1600)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Blog  STARGLIDE BLOG", f, textBrush, p21)
+						g.DrawString("Blog  STARGLIDE BLOG", f, textBrush, p21)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -1600 And ch_StaffRoll1_1_Py <= -1440 Then
 						Dim p22 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 1760 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Ci-en  STARGLIDE", f, textBrush, p22)
+						g.DrawString("Ci-en  STARGLIDE", f, textBrush, p22)
 					Else
 						Dim p22 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1760)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("Ci-en  STARGLIDE", f, textBrush, p22)
+						g.DrawString("Ci-en  STARGLIDE", f, textBrush, p22)
 					End If
 
 					If ch_StaffRoll1_1_Py >= -1760 And ch_StaffRoll1_1_Py <= -1600 Then
 						Dim p23 As New System.Drawing.Point(ch_StaffRoll1_1_Px + Rnd1.Next(10) - Rnd1.Next(10), ch_StaffRoll1_1_Py + 1920 + Rnd1.Next(10) - Rnd1.Next(10))
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("(c)2025  STARGLIDE", f, textBrush, p23)
+						g.DrawString("(c)2025  STARGLIDE", f, textBrush, p23)
 					Else
 						Dim p23 As New System.Drawing.Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
-						System.Drawing.Graphics.FromImage(CanvasWork).DrawString("(c)2025  STARGLIDE", f, textBrush, p23)
+						g.DrawString("(c)2025  STARGLIDE", f, textBrush, p23)
 					End If
 
 					f.Dispose()
 					f2.Dispose()
 					textBrush.Dispose()
+					g.Dispose()
 				End If
 				' X stays at 390 and only Y moves. This step sits outside the ship blocks, so the
 				' timeline runs the same for every m_Jiki_No.

@@ -16,10 +16,11 @@ Partial Public Class Form1
 #Region "ゲームオーバーの描画"
     Sub DisplayGameOverCG_Ptn1_1_1(ByVal CanvasWork As Bitmap,
                           ByVal Img As Image)
+        Dim g = Graphics.FromImage(CanvasWork)
         ' Frames 41 to 70 zoom the image out of the center. At 70 it is about 386 by 191 at (447,
         ' 264), just short of the 400 by 200 hold at (440, 260).
         If ch_GameOver_Scnt >= 41 And ch_GameOver_Scnt <= 70 Then
-            Graphics.FromImage(CanvasWork).DrawImage(Img,
+            g.DrawImage(Img,
                                   CInt(640 - 6.65 * (ch_GameOver_Scnt - 41)),
                                   CInt(360 - 3.3 * (ch_GameOver_Scnt - 41)),
                                   CInt(13.3 * (ch_GameOver_Scnt - 41)),
@@ -27,18 +28,19 @@ Partial Public Class Form1
                                   )
         End If
         If ch_GameOver_Scnt >= 71 And ch_GameOver_Scnt <= 150 Then
-            Graphics.FromImage(CanvasWork).DrawImage(Img,
+            g.DrawImage(Img,
                                      440, 260, 400, 200)
         End If
         ' Frames 151 to 180 shrink it back toward the center, to about 14 by 9 at frame 180.
         If ch_GameOver_Scnt >= 151 And ch_GameOver_Scnt <= 180 Then
-            Graphics.FromImage(CanvasWork).DrawImage(Img,
+            g.DrawImage(Img,
                                     CInt(440 + 6.65 * (ch_GameOver_Scnt - 151)),
                                     CInt(260 + 3.3 * (ch_GameOver_Scnt - 151)),
                                     CInt(400 - 13.3 * (ch_GameOver_Scnt - 151)),
                                     CInt(200 - 6.6 * (ch_GameOver_Scnt - 151))
                                     )
         End If
+        g.Dispose()
         ' Past frame 180 the counter is parked at 183 and ch_Jiki1_1_Active drops to 1, so
         ' DisplayGameOver1_1_1 stops advancing it, and m_Jiki_Suu is set to 10. This reset is
         ' reached only when m_Jiki_No is 1 to 3.
@@ -63,7 +65,9 @@ Partial Public Class Form1
                 Dim sb As New SolidBrush(Color.Yellow)
                 Dim p As New Point(530 + r.Next(10) - r.Next(10),
                                    300 + r.Next(10) - r.Next(10))
-                Graphics.FromImage(CanvasWork).DrawString("GAME OVER", f, sb, p)
+                Dim g = Graphics.FromImage(CanvasWork)
+                g.DrawString("GAME OVER", f, sb, p)
+                g.Dispose()
                 f.Dispose()
                 sb.Dispose()
             End If
@@ -113,19 +117,17 @@ Partial Public Class Form1
         ' alone.
         If m_Back_No = 0 Then
             If m_GameTime >= -1200 And m_GameTime <= -800 Then
-                Graphics.FromImage(CanvasWork).
-                    DrawImage(PicBack0_0_0.Image, 0, 0, B1280, B720)
+                Dim g = Graphics.FromImage(CanvasWork)
+                g.DrawImage(PicBack0_0_0.Image, 0, 0, B1280, B720)
 
                 If m_Jiki_No = 1 Then
-                    Graphics.FromImage(CanvasWork).
-                        DrawImage(PicJikiSelect00.Image, 0, 0, B1280, B720)
+                    g.DrawImage(PicJikiSelect00.Image, 0, 0, B1280, B720)
                 ElseIf m_Jiki_No = 2 Then
-                    Graphics.FromImage(CanvasWork).
-                        DrawImage(PicJikiSelect01.Image, 0, 0, B1280, B720)
+                    g.DrawImage(PicJikiSelect01.Image, 0, 0, B1280, B720)
                 ElseIf m_Jiki_No = 3 Then
-                    Graphics.FromImage(CanvasWork).
-                        DrawImage(PicJikiSelect02.Image, 0, 0, B1280, B720)
+                    g.DrawImage(PicJikiSelect02.Image, 0, 0, B1280, B720)
                 End If
+                g.Dispose()
 
             End If
         End If
@@ -154,8 +156,9 @@ Partial Public Class Form1
             mx.Dispose()
         End If
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
-            Graphics.FromImage(CanvasWork).
-                DrawImage(ImageCg, 440, 260, 400, 200)
+            Dim gr = Graphics.FromImage(CanvasWork)
+            gr.DrawImage(ImageCg, 440, 260, 400, 200)
+            gr.Dispose()
         End If
         If m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200 Then
             ' アフィン変換
@@ -201,8 +204,9 @@ Partial Public Class Form1
             mx.Dispose()
         End If
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
-            Graphics.FromImage(CanvasWork).
-                DrawImage(ImageCg, 440, 260, 400, 200)
+            Dim gr = Graphics.FromImage(CanvasWork)
+            gr.DrawImage(ImageCg, 440, 260, 400, 200)
+            gr.Dispose()
         End If
         ' Shrinks back to the center while turning the other way. At k = 36 the box is 0.4 by 2
         ' and the turn is -360 degrees.
@@ -230,10 +234,10 @@ Partial Public Class Form1
                     ByVal Img00_01 As Image,
                       ByVal Img02 As Image,
                       ByVal Img03 As Image)
+        Dim g = Graphics.FromImage(CanvasWork)
         ' Opening  
         If m_GameTime >= -1600 And m_GameTime <= -1201 Then
-            Graphics.FromImage(CanvasWork).
-                     FillRectangle(Brushes.Black, 0, 0, B1280, B720)
+            g.FillRectangle(Brushes.Black, 0, 0, B1280, B720)
         End If
 
         If m_GameTime >= -1600 And m_GameTime <= -1564 Then
@@ -257,8 +261,7 @@ Partial Public Class Form1
             mx.Dispose()
         End If
         If m_GameTime >= -1563 And m_GameTime <= -1364 Then
-            Graphics.FromImage(CanvasWork).
-                     DrawImage(Img00_00, 0, 0, B1280, B720)
+            g.DrawImage(Img00_00, 0, 0, B1280, B720)
         End If
 
         ' Drawn after Img00_00's hold so it covers it, and before Img03 and Img02 so those stay on
@@ -280,8 +283,7 @@ Partial Public Class Form1
             mx.Dispose()
         End If
         If m_GameTime >= -1363 And m_GameTime <= -1200 Then
-            Graphics.FromImage(CanvasWork).
-                      DrawImage(Img00_01, 0, 0, B1280, B720)
+            g.DrawImage(Img00_01, 0, 0, B1280, B720)
         End If
 
         If m_GameTime >= -1500 And m_GameTime <= -1464 Then
@@ -303,8 +305,7 @@ Partial Public Class Form1
         End If
 
         If m_GameTime >= -1463 And m_GameTime <= -1421 Then
-            Graphics.FromImage(CanvasWork).
-                     DrawImage(Img03,
+            g.DrawImage(Img03,
                                 310,
                                 220,
                                 660, 280
@@ -312,8 +313,7 @@ Partial Public Class Form1
         End If
         ' Slides 31 pixels a frame, reaching x = 620 at k = 10, where the right edge sits at 1280.
         If m_GameTime >= -1420 And m_GameTime <= -1410 Then
-            Graphics.FromImage(CanvasWork).
-                     DrawImage(Img03,
+            g.DrawImage(Img03,
                                 310 + 31 * (m_GameTime + 1420),
                                 220,
                                 660, 280
@@ -321,8 +321,7 @@ Partial Public Class Form1
         End If
 
         If m_GameTime >= -1410 And m_GameTime <= -1321 Then
-            Graphics.FromImage(CanvasWork).
-                     DrawImage(Img03,
+            g.DrawImage(Img03,
                                 620,
                                 220,
                                 660, 280
@@ -330,16 +329,14 @@ Partial Public Class Form1
         End If
         ' Drops 10 pixels a frame to y = 430 at k = 21, leaving the bottom edge at 710.
         If m_GameTime >= -1322 And m_GameTime <= -1301 Then
-            Graphics.FromImage(CanvasWork).
-                     DrawImage(Img03,
+            g.DrawImage(Img03,
                                 620,
                                  220 + 10 * (m_GameTime + 1322),
                                 660, 280
                                 )
         End If
         If m_GameTime >= -1300 And m_GameTime <= -1201 Then
-            Graphics.FromImage(CanvasWork).
-                     DrawImage(Img03,
+            g.DrawImage(Img03,
                                 620,
                                 430,
                                 660, 280
@@ -366,8 +363,7 @@ Partial Public Class Form1
 
 
         If m_GameTime >= -1463 And m_GameTime <= -1431 Then
-            Graphics.FromImage(CanvasWork).
-                     DrawImage(Img02,
+            g.DrawImage(Img02,
                                 310,
                                 210,
                                 660, 300
@@ -375,8 +371,7 @@ Partial Public Class Form1
         End If
         ' Starts sliding 10 frames before Img03 and reaches x = 620 at k = 10.
         If m_GameTime >= -1430 And m_GameTime <= -1420 Then
-            Graphics.FromImage(CanvasWork).
-                     DrawImage(Img02,
+            g.DrawImage(Img02,
                                 310 + 31 * (m_GameTime + 1430),
                                 210,
                                 660, 300
@@ -384,8 +379,7 @@ Partial Public Class Form1
         End If
 
         If m_GameTime >= -1420 And m_GameTime <= -1321 Then
-            Graphics.FromImage(CanvasWork).
-                     DrawImage(Img02,
+            g.DrawImage(Img02,
                                 620,
                                 210,
                                 660, 300
@@ -394,21 +388,20 @@ Partial Public Class Form1
         ' Rises 10 pixels a frame to y = 0 at k = 21, so Img02 ends at the top right and Img03 at
         ' the bottom right.
         If m_GameTime >= -1322 And m_GameTime <= -1301 Then
-            Graphics.FromImage(CanvasWork).
-                     DrawImage(Img02,
+            g.DrawImage(Img02,
                                 620,
                                 210 - 10 * (m_GameTime + 1322),
                                 660, 300
                                 )
         End If
         If m_GameTime >= -1300 And m_GameTime <= -1201 Then
-            Graphics.FromImage(CanvasWork).
-                     DrawImage(Img02,
+            g.DrawImage(Img02,
                                 620,
                                 0,
                                 660, 300
                                 )
         End If
+        g.Dispose()
     End Sub
 
     Sub DisplayOp_Cg1_1_1(ByVal CanvasWork As Bitmap)
